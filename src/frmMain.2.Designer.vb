@@ -1,0 +1,64 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnInputPriConfig As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents btnMonitorConfig As System.Windows.Forms.Button
+    Friend WithEvents pnlMonConfig As System.Windows.Forms.Panel
+    Friend WithEvents lblMotorSpeedV As System.Windows.Forms.Label
+    Friend WithEvents cmbMonComm As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents cmbMonMotorSpeed As System.Windows.Forms.ComboBox
+    Friend WithEvents btnPositionDisplay As System.Windows.Forms.Button
+    Friend WithEvents cmbMonType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents btnSecondaryInput As System.Windows.Forms.Button
+    Friend WithEvents btnFirmwareUpdates As System.Windows.Forms.Button
+    Friend WithEvents pnlPrimaryInput As System.Windows.Forms.Panel
+    Friend WithEvents cmbPIComm As System.Windows.Forms.ComboBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents pnlPosition As System.Windows.Forms.Panel
+    Friend WithEvents cmbPosComm As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents pnlFirmwareUpdates As System.Windows.Forms.Panel
+    Friend WithEvents cmbPIType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents btnClearSelections As System.Windows.Forms.Button
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents btnStartOver As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents cmbStowLogic As System.Windows.Forms.ComboBox
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lblMotorSpeedH As System.Windows.Forms.Label
+    Friend WithEvents cmbMonHSpeed As System.Windows.Forms.ComboBox
+    Friend WithEvents pnlSavePopup As System.Windows.Forms.Panel
+    Friend WithEvents lblVerCal As System.Windows.Forms.Label
+    Friend WithEvents lblHorCal As System.Windows.Forms.Label
+    Friend WithEvents btnEBDiagInstrct As System.Windows.Forms.Button
+    Friend WithEvents tbLeftCal As System.Windows.Forms.TextBox
+    Friend WithEvents tbVerCal As System.Windows.Forms.TextBox
+    Friend WithEvents tbInstructions As System.Windows.Forms.TextBox
+    Friend WithEvents btnSaveCont As System.Windows.Forms.Button
+    Friend WithEvents tbHorTvl As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents tbRightCal As System.Windows.Forms.TextBox
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents tbCurrSC1SN As System.Windows.Forms.TextBox
+    Friend WithEvents chkFirmwareOut As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPIOut As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPDOut As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMonOut As System.Windows.Forms.CheckBox
+    Friend WithEvents cmbSI4Type As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents cmbSI4Comm As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSI3Type As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents cmbSI3Comm As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSI2Type As System.Windows.Forms.ComboBox
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents cmbSI2Comm As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSI1Type As System.Windows.Forms.ComboBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+
+End Class

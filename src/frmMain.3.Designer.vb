@@ -1,0 +1,53 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cmbSI1Comm As System.Windows.Forms.ComboBox
+    Friend WithEvents tbCurrSC4SN As System.Windows.Forms.TextBox
+    Friend WithEvents tbCurrSC3SN As System.Windows.Forms.TextBox
+    Friend WithEvents tbCurrSC2SN As System.Windows.Forms.TextBox
+    Friend WithEvents tbCurrMonSN As System.Windows.Forms.TextBox
+    Friend WithEvents lblCurrMonSN As System.Windows.Forms.Label
+    Friend WithEvents tbCurrPCSN As System.Windows.Forms.TextBox
+    Friend WithEvents lblCurrPCSN As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents tbCurrMDSN As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents tbGN As System.Windows.Forms.TextBox
+    Friend WithEvents lblGN3 As System.Windows.Forms.Label
+    Friend WithEvents lblGN As System.Windows.Forms.Label
+    Friend WithEvents lblGN2 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents tbCurrPDSN As System.Windows.Forms.TextBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents chkSecureSetup As System.Windows.Forms.CheckBox
+    Friend WithEvents btnValveConfig As System.Windows.Forms.Button
+    Friend WithEvents pnlValve As System.Windows.Forms.Panel
+    Friend WithEvents chkValveClose As System.Windows.Forms.CheckBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents cmbValveModel As System.Windows.Forms.ComboBox
+    Friend WithEvents chkMonTerminated As System.Windows.Forms.CheckBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents chkPIterminated As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPIRF As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPICAN As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI4Terminated As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI4RF As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI4CAN As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI3Terminated As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI3RF As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI3CAN As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI2Terminated As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI2RF As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI2CAN As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI1Terminated As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI1RF As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSI1CAN As System.Windows.Forms.CheckBox
+    Friend WithEvents chkValveTerminated As System.Windows.Forms.CheckBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents tbValveID As System.Windows.Forms.TextBox
+    Friend WithEvents lblValveID As System.Windows.Forms.Label
+    Friend WithEvents btnBrowse As System.Windows.Forms.Button
+End Class

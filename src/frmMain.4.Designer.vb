@@ -1,0 +1,59 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents tbPathForSave As System.Windows.Forms.ComboBox
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents tbVerTravel As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblHorzTvl As System.Windows.Forms.Label
+    Friend WithEvents tbCE As System.Windows.Forms.CheckBox
+    Friend WithEvents chkValveACAO As System.Windows.Forms.CheckBox
+    Friend WithEvents chkS4ReverseH As System.Windows.Forms.CheckBox
+    Friend WithEvents chkS4ReverseV As System.Windows.Forms.CheckBox
+    Friend WithEvents chkS3ReverseH As System.Windows.Forms.CheckBox
+    Friend WithEvents chkS3ReverseV As System.Windows.Forms.CheckBox
+    Friend WithEvents chkS2ReverseH As System.Windows.Forms.CheckBox
+    Friend WithEvents chkS2ReverseV As System.Windows.Forms.CheckBox
+    Friend WithEvents chkS1ReverseH As System.Windows.Forms.CheckBox
+    Friend WithEvents chkS1ReverseV As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPIReverseH As System.Windows.Forms.CheckBox
+    Friend WithEvents chkPIReverseV As System.Windows.Forms.CheckBox
+    Friend WithEvents lblReversH As System.Windows.Forms.Label
+    Friend WithEvents lblReversV As System.Windows.Forms.Label
+    Friend WithEvents lblRevers As System.Windows.Forms.Label
+    Friend WithEvents gbByDevice As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button3 As System.Windows.Forms.Button
+    Friend WithEvents lblMonSource1 As System.Windows.Forms.Label
+    Friend WithEvents tbMonitorSourceAddress As System.Windows.Forms.TextBox
+    Friend WithEvents lblMonSource2 As System.Windows.Forms.Label
+    Friend WithEvents lblOptionalValveFunction As System.Windows.Forms.Label
+    Friend WithEvents tbSI4SourceAddress As System.Windows.Forms.TextBox
+    Friend WithEvents tbPISourceAddress As System.Windows.Forms.TextBox
+    Friend WithEvents tbSI3SourceAddress As System.Windows.Forms.TextBox
+    Friend WithEvents lbSourceAddress As System.Windows.Forms.Label
+    Friend WithEvents tbSI2SourceAddress As System.Windows.Forms.TextBox
+    Friend WithEvents tbSI1SourceAddress As System.Windows.Forms.TextBox
+    Friend WithEvents chkShowAdvanced As System.Windows.Forms.CheckBox
+    Friend WithEvents MnuFileOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFileExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents oToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuHelp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents lblPosDisplaySource As System.Windows.Forms.Label
+    Friend WithEvents tbPosDSourceAddress As System.Windows.Forms.TextBox
+    Friend WithEvents btnEncode As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnDecode As System.Windows.Forms.ToolStripButton
+    Friend WithEvents chkShowAdvancedWebVer As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMonitorAdvanced As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMonAndPosSrceAdvanced As System.Windows.Forms.CheckBox
+    Friend WithEvents chkSupervised As System.Windows.Forms.CheckBox
+    Friend WithEvents chkUseValvePriorities As System.Windows.Forms.CheckBox
+    Friend WithEvents lblValvePriority1 As System.Windows.Forms.Label
+    Friend WithEvents cmbSI4ValvePriority As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbPIValvePriority As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSI3ValvePriority As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbSI1ValvePriority As System.Windows.Forms.ComboBox
+
+End Class

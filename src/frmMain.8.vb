@@ -1,0 +1,404 @@
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region "Update panels"
+
+#End Region
+
+#Region "Save button click"
+    ''' <summary>
+    ''' Button to save out configuration settings
+    ''' Writes to a file and popups message
+    ''' </summary>
+    Private Sub tsSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsSave.Click
+
+        ' Writes one record per saved control as type name, control name and value; tsOpen_Click
+        ' reads the same layout back, so the two must change together.
+        Dim saveDialog As New SaveFileDialog
+        If tbPathForSave.Text.ToString <> "" Then
+            saveDialog.InitialDirectory = tbPathForSave.Text.ToString
+        End If
+
+        saveDialog.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
+        saveDialog.FilterIndex = 1
+        ' RestoreDirectory puts the process current directory back after the dialog closes, so
+        ' browsing here does not change relative paths used elsewhere.
+        saveDialog.RestoreDirectory = True
+
+        If Windows.Forms.DialogResult.OK = saveDialog.ShowDialog() Then
+            Try
+
+                Dim strFileName As String
+                strFileName = saveDialog.FileName.ToString
+
+
+                If strFileName Is Nothing Then
+                    Exit Sub
+                Else
+                    'write all text boxes, check boxes, and combo boxes to file
+
+                    FileOpen(1, strFileName, OpenMode.Output)
+
+                    Dim ctl As System.Windows.Forms.Control
+                    Dim cb As System.Windows.Forms.CheckBox
+                    Dim combo As System.Windows.Forms.ComboBox
+                    Dim mtb As System.Windows.Forms.MaskedTextBox
+                    Dim tb As System.Windows.Forms.TextBox
+
+                    ' The type match is on the exact full type name, so a control of a derived
+                    ' class is not saved. Each record is three comma-separated fields and the
+                    ' loader splits on every comma, so a saved value must not contain one.
+                    For Each ctl In pnlMonConfig.Controls
+                        If ctl.GetType().ToString() = "System.Windows.Forms.CheckBox" Then
+                            cb = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & cb.Checked.ToString & vbNewLine)
+                        End If
+
+                        If ctl.GetType().ToString() = "System.Windows.Forms.ComboBox" Then
+                            combo = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & combo.SelectedIndex.ToString & vbNewLine)
+                        End If
+
+                        If ctl.GetType().ToString() = "System.Windows.Forms.MaskedTextBox" Then
+                            mtb = ctl
+                            ' Only these two masked text boxes are saved, and the loader restores
+                            ' masked text boxes from pnlMonConfig only.
+                            If mtb.Name = "tbVerTravel" Or mtb.Name = "tbHorTvl" Then
+                                Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & mtb.Text.ToString & vbNewLine)
+                            End If
+                        End If
+
+                        ' InStr returns the match position, or 0 when absent. And works bitwise
+                        ' here on that Integer and the Boolean type test (True is -1), so position
+                        ' 5 with a TextBox gives 5, which counts as true, and any position with a
+                        ' non-TextBox gives 0.
+                        If InStr(ctl.Name.ToString(), "SourceAddress") And ctl.GetType().ToString() = "System.Windows.Forms.TextBox" Then
+                            tb = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & tb.Text.ToString & vbNewLine)
+                        End If
+
+                    Next
+
+                    For Each ctl In pnlPrimaryInput.Controls
+                        If ctl.GetType().ToString() = "System.Windows.Forms.CheckBox" Then
+                            cb = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & cb.Checked.ToString & vbNewLine)
+                        End If
+
+                        If ctl.GetType().ToString() = "System.Windows.Forms.ComboBox" Then
+                            combo = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & combo.SelectedIndex.ToString & vbNewLine)
+                        End If
+
+                        If InStr(ctl.Name.ToString(), "SourceAddress") And ctl.GetType().ToString() = "System.Windows.Forms.TextBox" Then
+                            tb = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & tb.Text.ToString & vbNewLine)
+                        End If
+
+                    Next
+
+                    For Each ctl In pnlValve.Controls
+                        If ctl.GetType().ToString() = "System.Windows.Forms.CheckBox" Then
+                            cb = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & cb.Checked.ToString & vbNewLine)
+                        End If
+
+                        If ctl.GetType().ToString() = "System.Windows.Forms.ComboBox" Then
+                            combo = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & combo.SelectedIndex.ToString & vbNewLine)
+                        End If
+
+                        ' Unlike the other panels, every TextBox in pnlValve is saved, not only
+                        ' the source addresses.
+                        If ctl.GetType().ToString() = "System.Windows.Forms.TextBox" Then
+                            tb = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & tb.Text.ToString & vbNewLine)
+                        End If
+
+                    Next
+
+                    For Each ctl In pnlSavePopup.Controls
+                        ' From this panel, tbGN is the only text box saved.
+                        If ctl.GetType().ToString() = "System.Windows.Forms.TextBox" And ctl.Name.ToString() = "tbGN" Then
+                            tb = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & tb.Text.ToString & vbNewLine)
+                        End If
+                        If ctl.GetType().ToString() = "System.Windows.Forms.CheckBox" Then
+                            cb = ctl
+                            Print(1, ctl.GetType().ToString() & "," & ctl.Name.ToString() & ", " & cb.Checked.ToString & vbNewLine)
+                        End If
+                    Next
+
+                    ' FileClose with no argument closes every file opened with FileOpen, which
+                    ' frees file number 1 for the next save or open. The Catch does the same so
+                    ' that a failed write does not leave the file held.
+                    FileClose()
+
+                    MsgBox("Custom screen settings saved to " & strFileName)
+
+                End If
+            Catch Ex As Exception  ' Report error.
+                MsgBox(Ex.ToString)
+                FileClose()
+            End Try
+        End If
+
+
+    End Sub
+
+#End Region
+
+#Region "Open Click"
+    ''' <summary>
+    ''' Open configuration file and update settings
+    ''' </summary>
+    Private Sub tsOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsOpen.Click
+
+        Dim strFileName As String
+        Dim openFileDialog As New OpenFileDialog
+        Dim ftb As System.Windows.Forms.MaskedTextBox
+        Dim fcb As System.Windows.Forms.CheckBox
+        Dim combo As System.Windows.Forms.ComboBox
+        Dim tb As System.Windows.Forms.TextBox
+        Dim lineLocation As Integer = 0
+        Dim endlines As Integer = 0
+        Dim configurationfile() As String
+        Dim configurationobject() As String
+        Dim configurationvalue() As String
+
+        If tbPathForSave.Text.ToString <> "" Then
+            openFileDialog.InitialDirectory = tbPathForSave.Text.ToString
+        End If
+
+        openFileDialog.Filter = "txt files (*.txt)|*.txt|All files (*.*)|*.*"
+        openFileDialog.FilterIndex = 1
+        openFileDialog.RestoreDirectory = True
+
+        If Windows.Forms.DialogResult.OK = openFileDialog.ShowDialog() Then
+
+            strFileName = openFileDialog.FileName.ToString
+            If strFileName Is Nothing Then
+                Exit Sub
+            Else
+                'read all text boxes, check boxes, and combo boxes from a text file
+                FileOpen(1, strFileName, OpenMode.Input)
+
+                ' This is called before any record is applied, so values from the file override it
+                ' and controls missing from the file keep what it set.
+                SetScreenDefaults()
+
+                ' Each pass reads exactly three fields, so the file must hold whole records. The
+                ' arrays grow by one per record and index 0 stays unused, so records run from 1 to
+                ' endlines.
+                Do While Not EOF(1) ' Loop through the file
+                    lineLocation += 1
+                    ReDim Preserve configurationfile(lineLocation)
+                    ReDim Preserve configurationobject(lineLocation)
+                    ReDim Preserve configurationvalue(lineLocation)
+                    Input(1, configurationfile(lineLocation))
+                    Input(1, configurationobject(lineLocation))
+                    Input(1, configurationvalue(lineLocation))
+
+                Loop
+                FileClose()
+                endlines = lineLocation 'number of lines read
+
+                'read the check boxes
+                If endlines <> 0 Then
+                    For lineLocation = 1 To endlines
+                        ' Records with an empty field are skipped, so a text box saved empty is
+                        ' not cleared on load and keeps what SetScreenDefaults left.
+                        If configurationfile(lineLocation) <> "" And configurationobject(lineLocation) <> "" And configurationvalue(lineLocation) <> "" Then
+                            ' All check boxes are applied first, then combo boxes, then text,
+                            ' whatever the order in the file. Controls.Item returns Nothing when
+                            ' no control has that name, so each name is tried on every panel and
+                            ' set in each panel that has it.
+                            If configurationfile(lineLocation) = "System.Windows.Forms.CheckBox" Then
+                                fcb = pnlMonConfig.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(fcb) Then
+                                    ' The text "True" or "False" written by the save is converted
+                                    ' to Boolean here.
+                                    fcb.Checked = configurationvalue(lineLocation)
+                                End If
+                                fcb = pnlValve.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(fcb) Then
+                                    fcb.Checked = configurationvalue(lineLocation)
+                                End If
+                                fcb = pnlPrimaryInput.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(fcb) Then
+                                    fcb.Checked = configurationvalue(lineLocation)
+                                End If
+                                fcb = pnlSavePopup.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(fcb) Then
+                                    fcb.Checked = configurationvalue(lineLocation)
+                                End If
+
+                            End If
+                        End If
+
+                    Next
+
+                    'read the combo boxes
+                    For lineLocation = 1 To endlines
+                        If configurationfile(lineLocation) <> "" And configurationobject(lineLocation) <> "" And configurationvalue(lineLocation) <> "" Then
+                            If configurationfile(lineLocation) = "System.Windows.Forms.ComboBox" Then
+                                combo = pnlMonConfig.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(combo) Then
+                                    ' The saved text is converted to an Integer index. A value of
+                                    ' -1 clears the selection, and an index beyond the list raises
+                                    ' an exception.
+                                    combo.SelectedIndex = configurationvalue(lineLocation)
+                                End If
+
+                                combo = pnlValve.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(combo) Then
+                                    combo.SelectedIndex = configurationvalue(lineLocation)
+                                End If
+
+                                combo = pnlPrimaryInput.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(combo) Then
+                                    combo.SelectedIndex = configurationvalue(lineLocation)
+                                End If
+
+                                combo = pnlSavePopup.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(combo) Then
+                                    combo.SelectedIndex = configurationvalue(lineLocation)
+                                End If
+
+                            End If
+                        End If
+
+                    Next
+
+                    'read all other text boxes
+                    For lineLocation = 1 To endlines
+                        If configurationfile(lineLocation) <> "" And configurationobject(lineLocation) <> "" And configurationvalue(lineLocation) <> "" Then
+                            ' Masked text boxes are looked up only in pnlMonConfig, matching the
+                            ' two saved from it.
+                            If configurationfile(lineLocation) = "System.Windows.Forms.MaskedTextBox" Then
+                                ftb = pnlMonConfig.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(ftb) Then
+                                    ftb.Text = configurationvalue(lineLocation)
+                                End If
+                            End If
+                            If configurationfile(lineLocation) = "System.Windows.Forms.TextBox" Then
+                                tb = pnlMonConfig.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(tb) Then
+                                    tb.Text = configurationvalue(lineLocation)
+                                End If
+
+                                tb = pnlPrimaryInput.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(tb) Then
+                                    tb.Text = configurationvalue(lineLocation)
+                                End If
+
+                                tb = pnlValve.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(tb) Then
+                                    tb.Text = configurationvalue(lineLocation)
+                                End If
+
+                                tb = pnlSavePopup.Controls.Item(configurationobject(lineLocation))
+
+                            End If
+                        End If
+                    Next
+
+                End If
+
+                ipanel = 1
+                RefreshPanels(False)
+
+                MsgBox("Screen updated with saved settings.")
+
+                Exit Sub
+            End If
+        End If
+
+    End Sub
+
+#End Region
+
+#Region "Leave focus of Position Descriptor Source Address"
+
+    ''' <summary>
+    ''' Test for proper source address of the position descriptor output
+    ''' </summary>
+    Private g As Boolean
+    ''' <summary>
+    ''' Checks the typed text against the two-character hex values C0 to DF, which is 192 to 223
+    ''' decimal.
+    ''' </summary>
+    Private Sub tbPosDSourceAddress_LostFocus(ByVal sender As Object, _
+                   ByVal e As System.EventArgs) Handles tbPosDSourceAddress.LostFocus
+
+        Dim tb As System.Windows.Forms.TextBox
+
+        ' The flag stops a LostFocus raised while this handler is still running, such as around
+        ' the message box, from validating a second time.
+        If g = False Then
+            g = True
+
+            tb = sender
+            ' Upper-casing lets "c5" pass and stores it as "C5".
+            tb.Text = UCase(tb.Text.ToString)
+
+            ' InStr returns 1 for an empty search string, so the empty check is needed. The length
+            ' check limits matches to two characters.
+            If InStr("C0,C1,C2,C3,C4,C5,C6,C7,C8,C9,CA,CB,CC,CD,CE,CF,D0,D1,D2,D3,D4,D5,D6,D7,D8,D9,DA,DB,DC,DD,DE,DF", _
+                   tb.Text.ToString) < 1 Or tb.Text.ToString = "" Or _
+                   tb.Text.ToString.Length <> 2 Then
+                MsgBox("The source address value must be between C0 and DF")
+            End If
+            tb = Nothing
+
+            g = False
+        End If
+    End Sub
+
+#End Region
+
+#Region "Leave focus of Monitor Source Address"
+
+    ''' <summary> 
+    ''' Test for proper source address of the monitor
+    ''' </summary> 
+    Private h As Boolean
+    ''' <summary>
+    ''' This is the same check as for the position descriptor, but for the range 80 to 9F, which is
+    ''' 128 to 159 decimal.
+    ''' </summary>
+    Private Sub tbMonitorSourceAddress_LostFocus(ByVal sender As Object, _
+                  ByVal e As System.EventArgs) Handles tbMonitorSourceAddress.LostFocus
+
+        Dim tb As System.Windows.Forms.TextBox
+
+        If h = False Then
+            h = True
+
+            tb = sender
+            tb.Text = UCase(tb.Text.ToString)
+
+            If InStr("80,81,82,83,84,85,86,87,88,89,8A,8B,8C,8D,8E,8F,90,91,92,93,94,95,96,97,98,99,9A,9B,9C,9D,9E,9F", _
+            tb.Text.ToString) < 1 Or tb.Text.ToString = "" Or _
+            tb.Text.ToString.Length <> 2 Then
+                MsgBox(Prompt:="The source address value must be between 80 and 9F", _
+                Buttons:=vbExclamation)
+            ElseIf tbMonitorSourceAddress.Text.ToString <> "80" Then
+                MsgBox(Prompt:="The source address of the monitor does not typically need to be changed to a value different from 80.  This should be changed to another value if there is a non-Melsarel Brass input control requiring it or if there are multiple monitors on the CAN bus.", _
+                Buttons:=vbExclamation)
+            End If
+            tb = Nothing
+
+
+            h = False
+        End If
+
+    End Sub
+
+#End Region
+
+#Region "windows form designer generated code "
+
+#End Region
+
+End Class

@@ -1,0 +1,51 @@
+Partial Class frmPackage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents btnClearSelections As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents cmbSidewinder As System.Windows.Forms.ComboBox
+    Friend WithEvents pnlSavePopup As System.Windows.Forms.Panel
+    Friend WithEvents tbPathForSave As System.Windows.Forms.ComboBox
+    Friend WithEvents btnBrowse As System.Windows.Forms.Button
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents tbInstructions As System.Windows.Forms.TextBox
+    Friend WithEvents btnSaveCont As System.Windows.Forms.Button
+    Friend WithEvents btnEBDiagInstrct As System.Windows.Forms.Button
+    Friend WithEvents lblSidewinderSerNum As System.Windows.Forms.Label
+    Friend WithEvents tbSidewinderSerNum As System.Windows.Forms.TextBox
+    Friend WithEvents lblSidewinderDevice1 As System.Windows.Forms.Label
+    Friend WithEvents tbSidewinderDevice1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSidewinderDevice4 As System.Windows.Forms.Label
+    Friend WithEvents tbSidewinderDevice4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSidewinderDevice3 As System.Windows.Forms.Label
+    Friend WithEvents tbSidewinderDevice3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblSidewinderDevice2 As System.Windows.Forms.Label
+    Friend WithEvents tbSidewinderDevice2 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbScorpion As System.Windows.Forms.ComboBox
+    Friend WithEvents lblScorpCmb As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblScorpionDevice4 As System.Windows.Forms.Label
+    Friend WithEvents tbScorpionDevice4 As System.Windows.Forms.TextBox
+    Friend WithEvents lblScorpionDevice3 As System.Windows.Forms.Label
+    Friend WithEvents tbScorpionDevice3 As System.Windows.Forms.TextBox
+    Friend WithEvents lblScorpionDevice2 As System.Windows.Forms.Label
+    Friend WithEvents tbScorpionDevice2 As System.Windows.Forms.TextBox
+    Friend WithEvents lblScorpionDevice1 As System.Windows.Forms.Label
+    Friend WithEvents tbScorpionDevice1 As System.Windows.Forms.TextBox
+    Friend WithEvents lblScorpionSerNum As System.Windows.Forms.Label
+    Friend WithEvents tbScorpionSerNum As System.Windows.Forms.TextBox
+    Friend WithEvents gbSidewinder As System.Windows.Forms.GroupBox
+    Friend WithEvents gbScorpion As System.Windows.Forms.GroupBox
+    Friend WithEvents cbScorpionTD4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbScorpionTD3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbScorpionTD2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbScorpionTD1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbScorpionT As System.Windows.Forms.CheckBox
+    Friend WithEvents lblT2 As System.Windows.Forms.Label
+    Friend WithEvents cbSidewinderTD4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbSidewinderTD3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbSidewinderTD2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbSidewinderTD1 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,535 @@
+Partial Public Class frmPackage
+    Inherits System.Windows.Forms.Form
+
+    ''' <summary>
+    ''' Sets up the serial-number and termination fields for the chosen package type, then resizes
+    ''' the form to fit.
+    ''' </summary>
+    Private Sub cmbSidewinder_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles cmbSidewinder.SelectedIndexChanged
+        Dim iPackageType As Integer = 0
+
+        ' Only one package list may hold a selection at a time, so the other list is cleared.
+        If cmbSidewinder.SelectedIndex <> -1 And cmbRalneren.SelectedIndex <> -1 Then
+            cmbRalneren.SelectedIndex = -1
+        End If
+
+        pnlSerNum.Visible = True
+        gbSidewinder.Visible = True
+        '------------------------------clean up labels------------------------------------------------
+        lblSidewinderDevice1.Text = ""
+        lblSidewinderDevice2.Text = ""
+        lblSidewinderDevice3.Text = ""
+        lblSidewinderDevice4.Text = ""
+        '---------------------------------------------------------------------------------------------
+        pnlSavePopup.Visible = False
+        lblSidewinderSerNum.Visible = True
+        tbSidewinderSerNum.Visible = True
+
+        '-----------------------------------set combo box length----------------------------------------------
+        'Package cbo
+        If cmbSidewinder.Items.Count <= 10 Then
+            cmbSidewinder.DropDownHeight = cmbSidewinder.Items.Count * (2 * cmbSidewinder.Font.Size)
+        Else
+            cmbSidewinder.DropDownHeight = 10 * (2 * cmbSidewinder.Font.Size)
+        End If
+
+        ' With 12 items at font size 8.25 this gives 12 × 16.5 = 198 pixels.
+        cmbSidewinder.DropDownHeight = cmbSidewinder.Items.Count * (2 * cmbSidewinder.Font.Size)
+        '----------------------------------------------------------------------------------------------------
+
+        iPackageType = frmMain.fComboSelection(cmbSidewinder.Name.ToString, cmbSidewinder.SelectedIndex)
+
+
+        ' Package types 0 and 9 ask for an HH serial number, type 2 asks for both an OEM and an HH
+        ' serial number, and the other types ask for an OEM serial number. Every type clears the
+        ' serial fields so values typed for the previous package are not carried over. Only the
+        ' first termination box, TD1, is offered. TD2 to TD4 always stay hidden.
+        If iPackageType = 0 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "HH Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+            ' Termination options are shown only when a package is actually selected. They are
+            ' hidden when the selection is cleared to -1.
+            If cmbSidewinder.SelectedIndex >= 0 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+        ElseIf iPackageType = 1 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "OEM Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+
+            If cmbSidewinder.SelectedIndex >= -1 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+        ElseIf iPackageType = 2 Then
+            ' This is the only type that shows two device fields, OEM first and then HH.
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "OEM Serial Number"
+            lblSidewinderDevice2.Text = "HH Serial Number"
+            lblSidewinderDevice2.Visible = True
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice2.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = True
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+            If cmbSidewinder.SelectedIndex >= -1 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+        ElseIf iPackageType = 3 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "OEM Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice2.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+
+            If cmbSidewinder.SelectedIndex >= -1 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+        ElseIf iPackageType = 4 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "OEM Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+
+            If cmbSidewinder.SelectedIndex >= -1 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+
+        ElseIf iPackageType = 5 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "OEM Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+
+            If cmbSidewinder.SelectedIndex >= -1 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+
+        ElseIf iPackageType = 6 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "OEM Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+
+            If cmbSidewinder.SelectedIndex >= -1 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+        ElseIf iPackageType = 7 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "OEM Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+
+            If cmbSidewinder.SelectedIndex >= -1 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+        ElseIf iPackageType = 8 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "OEM Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+
+            If cmbSidewinder.SelectedIndex >= -1 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+        ElseIf iPackageType = 9 Then
+            lblSidewinderDevice1.Visible = True
+            lblSidewinderDevice1.Text = "HH Serial Number"
+            lblSidewinderDevice2.Visible = False
+            lblSidewinderDevice3.Visible = False
+            lblSidewinderDevice4.Visible = False
+            tbSidewinderSerNum.Text = ""
+            tbSidewinderDevice1.Text = ""
+            tbSidewinderDevice1.Visible = True
+            tbSidewinderDevice2.Visible = False
+            tbSidewinderDevice3.Visible = False
+            tbSidewinderDevice4.Visible = False
+
+            If cmbSidewinder.SelectedIndex >= 0 Then
+                cbSidewinderT.Visible = True
+                cbSidewinderTD1.Visible = True
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = True
+            Else
+                cbSidewinderT.Visible = False
+                cbSidewinderTD1.Visible = False
+                cbSidewinderTD2.Visible = False
+                cbSidewinderTD3.Visible = False
+                cbSidewinderTD4.Visible = False
+                lblT1.Visible = False
+            End If
+        End If
+        Try
+            ' With no selection, Items.Item(-1) throws. The catch clears the group caption, and
+            ' focus still goes to the serial field with the caret at the end.
+            gbSidewinder.Text = Me.cmbSidewinder.Items.Item(cmbSidewinder.SelectedIndex)
+            tbSidewinderSerNum.Focus()
+            tbSidewinderSerNum.SelectionStart() = tbSidewinderSerNum.TextLength
+        Catch ex As Exception
+            gbSidewinder.Text = ""
+            tbSidewinderSerNum.Focus()
+            tbSidewinderSerNum.SelectionStart() = tbSidewinderSerNum.TextLength
+        End Try
+
+        ' A cleared selection hides the whole termination group after its caption was reset above.
+        If cmbSidewinder.SelectedIndex = -1 Then
+            gbSidewinder.Visible = False
+        End If
+
+        '----------------------------------------------
+        fPanelResize()
+        ' The height grows by the serial panel's height as it stands after fPanelResize, plus 25
+        ' pixels. The width follows the picture plus 75 pixels.
+        Me.Height = Me.Height + pnlSerNum.Height + 25
+        Me.Width = PictureBox1.Width + 75
+
+        ' Keeps the form above the bottom of the primary screen's working area. For example, with
+        ' a working height of 1040 and Top at 100, the height becomes 925 and the bottom lands at
+        ' 1025, 15 pixels short of the edge.
+        If Me.Bottom > Screen.PrimaryScreen.WorkingArea.Height Then
+            Me.Height = Screen.PrimaryScreen.WorkingArea.Height.ToString - (Me.Top + 15)
+        End If
+        ' Termination settings are applied last, after the visible fields for this package have
+        ' been chosen.
+        SetPackageTermination()
+        '----------------------------------------------
+    End Sub
+    ''' <summary>
+    ''' Opens a folder picker and stores the chosen folder in tbPathForSave. Any error is shown to
+    ''' the user in a message box rather than thrown.
+    ''' </summary>
+    Private Sub btnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse.Click
+        Dim oFolderBrowse As New System.Windows.Forms.FolderBrowserDialog
+        Dim Result As DialogResult
+
+        oFolderBrowse.ShowNewFolderButton = True
+
+        ' Starts the picker at the folder already entered, if there is one.
+        If tbPathForSave.Text.ToString <> "" Then
+            oFolderBrowse.SelectedPath = tbPathForSave.Text.ToString
+        End If
+
+
+        Result = oFolderBrowse.ShowDialog()
+        If Result = DialogResult.OK Then
+            Try
+                If oFolderBrowse.SelectedPath IsNot Nothing Then
+                    tbPathForSave.Text = oFolderBrowse.SelectedPath
+
+                    ' Makes sure the stored path always ends in a backslash. A drive root such as
+                    ' "C:\" already ends with one, so it is not doubled.
+                    If tbPathForSave.Text.ToString.Substring(tbPathForSave.Text.ToString.Length - 1, 1) <> "\" Then
+                        tbPathForSave.Text = tbPathForSave.Text.ToString & "\"
+                    End If
+                End If
+            Catch ex As Exception
+                MsgBox(ex.ToString)
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Turns an integer into four hex digits with the low byte first. For example 10 gives "0A00",
+    ''' 200 gives "C800", 2748 (ABC) gives "BC0A" and 4660 (1234) gives "3412". Values above 65535
+    ''' match no case and return an empty string.
+    ''' </summary>
+    Private Function fReturnByteString(ByVal iTemp As Integer) As String
+        Dim sTemp As String = ""
+
+        Select Case iTemp
+            Case Is <= 15
+                sTemp = Hex(iTemp)
+                sTemp = "0" & sTemp & "00"
+            Case Is <= 255
+                sTemp = Hex(iTemp)
+                sTemp = sTemp & "00"
+            Case Is <= 4095
+                sTemp = Hex(iTemp)
+                ' A three-digit hex value gets a zero put in front of its top digit so the high
+                ' byte is still two digits.
+                sTemp = sTemp.Substring(sTemp.Length - 2, 2) & "0" & sTemp.Substring(sTemp.Length - 3, 1)
+            Case Is <= 65535
+                sTemp = Hex(iTemp)
+                sTemp = sTemp.Substring(sTemp.Length - 2, 2) & sTemp.Substring(sTemp.Length - 4, 2)
+        End Select
+
+        Return sTemp
+    End Function
+
+    ''' <summary>
+    ''' Checksum byte for a string of hex digit pairs. The bytes are added together and the result
+    ''' is 256 minus the low byte of the sum, so the data plus the checksum adds up to a multiple of
+    ''' 256. For example "0102" sums to 3 and gives "FD". The input should hold an even number of
+    ''' hex digits. A pair that is not hex makes the conversion throw.
+    ''' </summary>
+    Private Function fmyGetCRC(ByVal sStringIn As String) As String
+        Dim iCRC As Integer = 0
+        Dim sByteString As String = ""
+        Dim sTotal As Integer = 0
+        Dim i As Object = 0
+        Dim iByteLen As Integer = 0
+
+        iCRC = 0
+        'THIS FUNCTION TAKES A STRING OF TEXT AND PERFORMS A CHECKSUM ON THE BYTES
+
+        '************************PUT THE SUM HERE AND ADD THEM
+        '************************CALCULATE THE CRC BYTE AND RETURN IT
+
+        iByteLen = CType((sStringIn.Length / 2) - 1, Integer)
+
+        ' An empty string gives an upper bound of -1, so the loop does not run and the sum stays
+        ' 0.
+        For i = 0 To iByteLen
+
+            sByteString = "&H" & sStringIn.Substring((i * 2), 2)
+            sTotal = sTotal + CDbl(sByteString)
+        Next
+
+
+        sStringIn = Hex(sTotal)
+
+        ' Only the low byte of the sum counts. A sum of 300 (12C) uses 2C.
+        If sStringIn.Length > 2 Then
+            'ONLY THE LAST TWO DIGITS
+            sByteString = sStringIn.Substring(sStringIn.Length - 2, 2)
+            iCRC = 256 - CDbl("&H" & sByteString)
+        Else
+            iCRC = 256 - CDbl("&H" & sStringIn)
+        End If
+
+        ' Keeps the result at exactly two digits. 10 becomes "0A", and a low byte of zero gives
+        ' 256 ("100"), which is cut to "00".
+        Dim sTemp As String = Hex(iCRC).ToString.PadLeft(2, "0")
+        If sTemp.Length > 2 Then
+            sTemp = sTemp.Substring(sTemp.Length - 2, 2)
+        End If
+
+        Return sTemp
+    End Function
+
+    ''' <summary>
+    ''' Same computation as fmyGetCRC: 256 minus the low byte of the summed hex pairs, returned as
+    ''' two hex digits. For example "0102" gives "FD" and an empty string gives "00".
+    ''' </summary>
+    Private Function fGetCRC(ByVal sStringIn As String) As String
+        Dim iCRC As Integer = 0
+        Dim sByteString As String = ""
+        Dim sTotal As Integer = 0
+        Dim i As Object = 0
+        Dim iByteLen As Integer = 0
+
+        iCRC = 0
+        'THIS FUNCTION TAKES A STRING OF TEXT AND PERFORMS A CHECKSUM ON THE BYTES
+
+        '************************PUT THE SUM HERE AND ADD THEM
+        '************************CALCULATE THE CRC BYTE AND RETURN IT
+
+        iByteLen = CType((sStringIn.Length / 2) - 1, Integer)
+
+        For i = 0 To iByteLen
+
+            sByteString = "&H" & sStringIn.Substring((i * 2), 2)
+            sTotal = sTotal + CDbl(sByteString)
+        Next
+
+
+        sStringIn = Hex(sTotal)
+
+        If sStringIn.Length > 2 Then
+            'ONLY THE LAST TWO DIGITS
+            sByteString = sStringIn.Substring(sStringIn.Length - 2, 2)
+            iCRC = 256 - CDbl("&H" & sByteString)
+        Else
+            iCRC = 256 - CDbl("&H" & sStringIn)
+        End If
+
+        Dim sTemp As String = Hex(iCRC).ToString.PadLeft(2, "0")
+        If sTemp.Length > 2 Then
+            sTemp = sTemp.Substring(sTemp.Length - 2, 2)
+        End If
+
+        Return sTemp
+    End Function
+
+End Class
