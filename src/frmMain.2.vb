@@ -34,6 +34,30 @@ Partial Public Class frmMain
         InitializeComponent()
     End Sub
 
+    ''' <summary>
+    ''' Lists the drives, applies the start file, then lets the change handlers act.
+    ''' </summary>
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim DriveList() As String = Environment.GetLogicalDrives()
+        tbPathForSave.Items.Clear()
+        tbPathForSave.Items.AddRange(DriveList)
+        If tbPathForSave.Items.Count > 0 Then tbPathForSave.SelectedIndex = tbPathForSave.Items.Count - 1
+
+        Call fApplyStart()
+        ' The secure-setup and close-on-stow records are written only where the start file shows
+        ' those options. The form is not shown yet, so the controls' Visible still reads False.
+        For iLine As Integer = 1 To If(sControlName Is Nothing, 0, UBound(sControlName))
+            If sControlProperty(iLine) = "Visible" And sControlValue(iLine) <> "False" Then
+                If sControlName(iLine) = "chkSecureSetup" Then bSS = True
+                If sControlName(iLine) = "chkValveClose" Then bVC = True
+            End If
+        Next
+
+        bInFormLoad = False
+        ipanel = 1
+        RefreshPanels(False)
+    End Sub
+
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
         ' components may still be Nothing, and other managed objects should only be released when

@@ -276,8 +276,11 @@ Partial Public Class frmMain
         btnFirmwareUpdates.BackColor = Color.DimGray
         btnFirmwareUpdates.ForeColor = Color.White
 
-        btnSave.BackColor = Color.DimGray
-        btnSave.ForeColor = Color.White
+        btnValveConfig.BackColor = Color.DimGray
+        btnValveConfig.ForeColor = Color.White
+
+        btnSecondaryInput.BackColor = Color.DimGray
+        btnSecondaryInput.ForeColor = Color.White
 
     End Sub
 

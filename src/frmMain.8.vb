@@ -2,7 +2,79 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 #Region "Update panels"
+    ''' <summary>
+    ''' Shows the panel of ipanel under the two button groups and hides the others: 1 input controls,
+    ''' 2 monitor, 3 valve, 4 save to USB, 5 position display, 6 firmware updates. The shown panel's
+    ''' button is marked. With bResize True only the shown panel is placed again.
+    ''' </summary>
+    Private Sub RefreshPanels(ByVal bResize As Boolean)
+        Dim pnlShow As Panel
+        Dim btnShow As Button
+        Select Case ipanel
+            Case 2
+                pnlShow = pnlMonConfig : btnShow = btnMonitorConfig
+            Case 3
+                pnlShow = pnlValve : btnShow = btnValveConfig
+            Case 4
+                pnlShow = pnlSavePopup : btnShow = btnSave
+            Case 5
+                pnlShow = pnlPosition : btnShow = btnPositionDisplay
+            Case 6
+                pnlShow = pnlFirmwareUpdates : btnShow = btnFirmwareUpdates
+            Case Else
+                pnlShow = pnlPrimaryInput : btnShow = btnInputPriConfig
+        End Select
 
+        pnlShow.Left = PictureBox1.Left
+        pnlShow.Top = Math.Max(gbByDevice.Bottom, IIf(GroupBox1.Visible, GroupBox1.Bottom, 0)) + 10
+        If bResize Then Exit Sub
+
+        For Each pnl As Panel In New Panel() {pnlPrimaryInput, pnlMonConfig, pnlValve, pnlSavePopup, pnlPosition, pnlFirmwareUpdates}
+            pnl.Visible = pnl Is pnlShow
+        Next
+        fSetButtonColors()
+        btnShow.BackColor = Color.Silver
+        btnShow.ForeColor = Color.Black
+    End Sub
+
+    ''' <summary>
+    ''' Puts every setting the user can change back to the designer's value. Visibility and combo
+    ''' lists are left alone, because fApplyStart sets them from the start file.
+    ''' </summary>
+    Private Sub SetScreenDefaults()
+        For Each tb As TextBox In New TextBox() {tbCurrMonSN, tbCurrPCSN, tbCurrSC1SN, tbCurrSC2SN, tbCurrSC3SN, tbCurrSC4SN, tbCurrPDSN, tbCurrMDSN, tbVerCal, tbLeftCal, tbRightCal}
+            tb.Text = ""
+        Next
+        tbPISourceAddress.Text = "A0" : tbSI1SourceAddress.Text = "A1" : tbSI2SourceAddress.Text = "A2"
+        tbSI3SourceAddress.Text = "A3" : tbSI4SourceAddress.Text = "A4"
+        tbPosDSourceAddress.Text = "C0"
+        tbGN.Text = "1"
+        tbValveID.Text = "0"
+        tbHorTvl.Text = "350" : tbVerTravel.Text = "350"
+
+        ' RF boxes are cleared before the CAN boxes are set, so no RF gateway notice appears.
+        For Each cb As CheckBox In New CheckBox() {chkPIRF, chkSI1RF, chkSI2RF, chkSI3RF, chkSI4RF, chkSI1CAN, chkSI2CAN, chkSI3CAN, chkSI4CAN, _
+                chkPIReverseH, chkPIReverseV, chkS1ReverseH, chkS1ReverseV, chkS2ReverseH, chkS2ReverseV, chkS3ReverseH, chkS3ReverseV, chkS4ReverseH, chkS4ReverseV, _
+                chkShowAdvanced, chkShowAdvancedWebVer, chkMonitorAdvanced, chkMonAndPosSrceAdvanced, chkNoLEDs, tbCE, chkUseValvePriorities, _
+                chkValveACAO, chkValveTerminated, chkValveClose, chkSecureSetup}
+            cb.Checked = False
+        Next
+        For Each cb As CheckBox In New CheckBox() {chkPICAN, chkPIterminated, chkSI1Terminated, chkSI2Terminated, chkSI3Terminated, chkSI4Terminated, _
+                chkMonTerminated, chkSupervised, chkMonOut, chkPIOut, chkPDOut, chkFirmwareOut}
+            cb.Checked = True
+        Next
+
+        For Each cmb As ComboBox In New ComboBox() {cmbPIValvePriority, cmbSI1ValvePriority, cmbSI2ValvePriority, cmbSI3ValvePriority, cmbSI4ValvePriority, _
+                cmbSI1Type, cmbSI2Type, cmbSI3Type, cmbSI4Type, cmbValveModel, cmbStowLogic, cmbPosComm, cmbMonHSpeed, cmbMonMotorSpeed, cmbMonType}
+            cmb.SelectedIndex = -1
+        Next
+        ' The first monitor type is chosen again from none, so its defaults are applied again.
+        If cmbPIType.Items.Count > 0 Then cmbPIType.SelectedIndex = 0
+        If cmbMonType.Items.Count > 0 Then cmbMonType.SelectedIndex = 0
+
+        tbInstructions.Visible = True
+        btnSaveCont.Text = "Save to USB"
+    End Sub
 #End Region
 
 #Region "Save button click"

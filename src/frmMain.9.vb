@@ -102,6 +102,12 @@ Partial Public Class frmMain
                                 If sControlName(iVar1) = "btnEncode" Then
                                     btnEncode.Visible = IIf(sControlValue(iVar1) = "False", False, True)
                                 End If
+                                If sControlName(iVar1) = "tsSave" Then
+                                    tsSave.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                End If
+                                If sControlName(iVar1) = "tsOpen" Then
+                                    tsOpen.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                End If
                                 Dim cCont As Control = Controls(sControlName(iVar1))
                                 If Not IsNothing(cCont) Then
                                     cCont.Visible = IIf(sControlValue(iVar1) = "False", False, True)
@@ -422,9 +428,6 @@ Partial Public Class frmMain
             fComboSelection = iSelectedIndex
         End If
     End Function
-    Const RFGatewayMsg As String = "RF is automatically present in the monitor.  You only need RF and CAN both enabled for the input control if you are using two CAN buses and want to connect them via RF gateway." + _
-                   vbNewLine + vbNewLine + vbNewLine + "Note the following when doing this:" + vbNewLine + "   1. The valve must be connected on the same CAN bus as the monitor " + vbNewLine + _
-                   "   for the hand held to control the valve." + vbNewLine + "   2. Each end of the CAN buses must be terminated."
 
     Private Sub chkPIRF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkPIRF.Click
         If DirectCast(sender, CheckBox).Checked And chkPICAN.Checked And Not (cmbPIType.SelectedIndex = 4) Then

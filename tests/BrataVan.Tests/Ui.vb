@@ -1,0 +1,67 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs test code on one UI thread with a message loop, the way the program runs, and answers the
+''' modal boxes it opens: message boxes are recorded and closed, file dialogs get the path set in
+''' FileAnswers.
+''' </summary>
+Friend Module Ui
+    Private invoker As Control
+    Public ReadOnly Messages As New List(Of String)
+    Public ReadOnly FileAnswers As New Queue(Of String)
+
+    Public Sub Run(ByVal action As Action)
+        If invoker Is Nothing Then
+            Dim ready As New ManualResetEvent(False)
+            Dim t As New Thread(Sub()
+                                    invoker = New Control()
+                                    invoker.CreateControl()
+                                    Dim tmr As New System.Windows.Forms.Timer With {.Interval = 50}
+                                    AddHandler tmr.Tick, AddressOf AnswerModalForms
+                                    tmr.Start()
+                                    ready.Set()
+                                    Application.Run()
+                                End Sub)
+            t.SetApartmentState(ApartmentState.STA)
+            t.IsBackground = True
+            t.Start()
+            ready.WaitOne()
+        End If
+        invoker.Invoke(action)
+    End Sub
+
+    ''' <summary>The main form as the program creates it, loaded with start.ini.</summary>
+    Public Function MainForm() As BrataVan.frmMain
+        Dim f As BrataVan.frmMain = Nothing
+        ' The program reads start.ini beside the running executable, which is the test host here.
+        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "start.ini"), Path.Combine(Application.StartupPath, "start.ini"), True)
+        Run(Sub()
+                BrataVan.My.MyProject.Forms.frmMain = Nothing
+                BrataVan.My.MyProject.Forms.frmPackage = Nothing
+                f = BrataVan.My.MyProject.Forms.frmMain
+                f.Show()
+            End Sub)
+        Messages.Clear()
+        Return f
+    End Function
+
+    Public Function Field(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+
+    Public Function Invoke(ByVal target As Object, ByVal name As String, ByVal ParamArray args() As Object) As Object
+        Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
+    End Function
+
+    Private Sub AnswerModalForms(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If f.GetType().Name = "MessageBoxForm" Then
+                Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.Close()
+            End If
+        Next
+    End Sub
+End Module
