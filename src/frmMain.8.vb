@@ -38,6 +38,63 @@ Partial Public Class frmMain
     End Sub
 
     ''' <summary>
+    ''' Secondary Controls shows the same panel: it holds input controls 2 to 5 under the primary.
+    ''' </summary>
+    Private Sub btnInputPriConfig_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnInputPriConfig.Click, btnSecondaryInput.Click
+        ipanel = 1
+        RefreshPanels(False)
+    End Sub
+
+    Private Sub btnMonitorConfig_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnMonitorConfig.Click
+        ipanel = 2
+        RefreshPanels(False)
+    End Sub
+
+    Private Sub btnValveConfig_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnValveConfig.Click
+        ipanel = 3
+        RefreshPanels(False)
+    End Sub
+
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
+        ipanel = 4
+        RefreshPanels(False)
+    End Sub
+
+    Private Sub btnPositionDisplay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPositionDisplay.Click
+        ipanel = 5
+        RefreshPanels(False)
+    End Sub
+
+    Private Sub btnFirmwareUpdates_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnFirmwareUpdates.Click
+        ipanel = 6
+        RefreshPanels(False)
+    End Sub
+
+    Private Sub btnStartOver_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnStartOver.Click
+        SetScreenDefaults()
+        ipanel = 1
+        RefreshPanels(False)
+    End Sub
+
+    Private Sub btnClearSelections_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClearSelections.Click
+        SetScreenDefaults()
+    End Sub
+
+    Private Sub btnExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the drives again, keeping a path the user typed.
+    ''' </summary>
+    Private Sub tbPathForSave_DropDown(ByVal sender As Object, ByVal e As EventArgs) Handles tbPathForSave.DropDown
+        Dim sPath As String = tbPathForSave.Text
+        tbPathForSave.Items.Clear()
+        tbPathForSave.Items.AddRange(Environment.GetLogicalDrives())
+        tbPathForSave.Text = sPath
+    End Sub
+
+    ''' <summary>
     ''' Puts every setting the user can change back to the designer's value. Visibility and combo
     ''' lists are left alone, because fApplyStart sets them from the start file.
     ''' </summary>
