@@ -346,7 +346,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub CheckValvePriorityConflict(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSI4ValvePriority.SelectedIndexChanged, cmbPIValvePriority.SelectedIndexChanged, cmbSI3ValvePriority.SelectedIndexChanged, cmbSI1ValvePriority.SelectedIndexChanged
+    Private Sub CheckValvePriorityConflict(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSI4ValvePriority.SelectedIndexChanged, cmbPIValvePriority.SelectedIndexChanged, cmbSI3ValvePriority.SelectedIndexChanged, cmbSI1ValvePriority.SelectedIndexChanged, cmbSI2ValvePriority.SelectedIndexChanged
         Dim index As Integer = -1
         Dim ivCombo As ComboBox
         Dim i As Integer

@@ -20,7 +20,7 @@ Partial Public Class frmMain
 
     Private ValvePrioritySelIndex As Object = {0, 1, 2, 4, 5}
 
-    Private ValvePriorityNames As Object = {"PI", "SI1", "SI2", "SI3", "SI4"}
+    Private ValvePriorityNames As Object = {"cmbPIValvePriority", "cmbSI1ValvePriority", "cmbSI2ValvePriority", "cmbSI3ValvePriority", "cmbSI4ValvePriority"}
     ''' <summary>
     ''' Boolean(4) sets the upper bound, so this holds five flags, one per entry in
     ''' ValvePriorityNames, all starting False.

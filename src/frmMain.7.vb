@@ -137,7 +137,7 @@ Partial Public Class frmMain
         chkSupervised.Visible = False
         If sMonitorTypeOut = SCORPION_EXM_7400 Or sMonitorTypeOut = SCORPION_EXM_8294 Or sMonitorTypeOut = SCORPION_8294_FFFP Or _
             sMonitorTypeOut = SCORPION_FFFP Or sMonitorTypeOut = LANDATRO_SCORPION_EXM Or sMonitorTypeOut = SKYSTREAM Or sMonitorTypeOut = LANDATRO_SCORPION_FFFP _
-            Or sMonitorTypeOut = BOA Then
+            Or sMonitorTypeOut = BOA Or sMonitorTypeOut = SKYSTREAM_7500 Or sMonitorTypeOut = SKYSTREAM_7500_FFFP Or sMonitorTypeOut = SKYSTREAM_7500_2 Or sMonitorTypeOut = SKYSTREAM_7500_2_FFFP Then
             ' The Landatro Scorpion models always hide the source address, while still setting it
             ' to "80". Keep the Text assignment even though the box is hidden.
             If sMonitorTypeOut = LANDATRO_SCORPION_EXM Or sMonitorTypeOut = LANDATRO_SCORPION_FFFP Then
