@@ -335,41 +335,7 @@ Partial Public Class frmMain
                 FileClose()
                 endlines = lineLocation 'number of lines read
 
-                'read the check boxes
                 If endlines <> 0 Then
-                    For lineLocation = 1 To endlines
-                        ' Records with an empty field are skipped, so a text box saved empty is
-                        ' not cleared on load and keeps what SetScreenDefaults left.
-                        If configurationfile(lineLocation) <> "" And configurationobject(lineLocation) <> "" And configurationvalue(lineLocation) <> "" Then
-                            ' All check boxes are applied first, then combo boxes, then text,
-                            ' whatever the order in the file. Controls.Item returns Nothing when
-                            ' no control has that name, so each name is tried on every panel and
-                            ' set in each panel that has it.
-                            If configurationfile(lineLocation) = "System.Windows.Forms.CheckBox" Then
-                                fcb = pnlMonConfig.Controls.Item(configurationobject(lineLocation))
-                                If Not IsNothing(fcb) Then
-                                    ' The text "True" or "False" written by the save is converted
-                                    ' to Boolean here.
-                                    fcb.Checked = configurationvalue(lineLocation)
-                                End If
-                                fcb = pnlValve.Controls.Item(configurationobject(lineLocation))
-                                If Not IsNothing(fcb) Then
-                                    fcb.Checked = configurationvalue(lineLocation)
-                                End If
-                                fcb = pnlPrimaryInput.Controls.Item(configurationobject(lineLocation))
-                                If Not IsNothing(fcb) Then
-                                    fcb.Checked = configurationvalue(lineLocation)
-                                End If
-                                fcb = pnlSavePopup.Controls.Item(configurationobject(lineLocation))
-                                If Not IsNothing(fcb) Then
-                                    fcb.Checked = configurationvalue(lineLocation)
-                                End If
-
-                            End If
-                        End If
-
-                    Next
-
                     'read the combo boxes
                     For lineLocation = 1 To endlines
                         If configurationfile(lineLocation) <> "" And configurationobject(lineLocation) <> "" And configurationvalue(lineLocation) <> "" Then
@@ -395,6 +361,41 @@ Partial Public Class frmMain
                                 combo = pnlSavePopup.Controls.Item(configurationobject(lineLocation))
                                 If Not IsNothing(combo) Then
                                     combo.SelectedIndex = configurationvalue(lineLocation)
+                                End If
+
+                            End If
+                        End If
+
+                    Next
+
+                    'read the check boxes
+                    For lineLocation = 1 To endlines
+                        ' Records with an empty field are skipped, so a text box saved empty is
+                        ' not cleared on load and keeps what SetScreenDefaults left.
+                        If configurationfile(lineLocation) <> "" And configurationobject(lineLocation) <> "" And configurationvalue(lineLocation) <> "" Then
+                            ' Combo boxes are applied first, then check boxes, then text,
+                            ' whatever the order in the file, so the defaults that a monitor type
+                            ' sets do not undo a saved check box. Controls.Item returns Nothing when
+                            ' no control has that name, so each name is tried on every panel and
+                            ' set in each panel that has it.
+                            If configurationfile(lineLocation) = "System.Windows.Forms.CheckBox" Then
+                                fcb = pnlMonConfig.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(fcb) Then
+                                    ' The text "True" or "False" written by the save is converted
+                                    ' to Boolean here.
+                                    fcb.Checked = configurationvalue(lineLocation)
+                                End If
+                                fcb = pnlValve.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(fcb) Then
+                                    fcb.Checked = configurationvalue(lineLocation)
+                                End If
+                                fcb = pnlPrimaryInput.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(fcb) Then
+                                    fcb.Checked = configurationvalue(lineLocation)
+                                End If
+                                fcb = pnlSavePopup.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(fcb) Then
+                                    fcb.Checked = configurationvalue(lineLocation)
                                 End If
 
                             End If
@@ -430,6 +431,9 @@ Partial Public Class frmMain
                                 End If
 
                                 tb = pnlSavePopup.Controls.Item(configurationobject(lineLocation))
+                                If Not IsNothing(tb) Then
+                                    tb.Text = configurationvalue(lineLocation)
+                                End If
 
                             End If
                         End If

@@ -61,6 +61,16 @@ Friend Module Ui
             If f.GetType().Name = "MessageBoxForm" Then
                 Messages.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.Close()
+            ElseIf f.GetType().Name = "DialogForm" Then
+                Dim dialog = TryCast(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), FileDialog)
+                If dialog IsNot Nothing AndAlso FileAnswers.Count > 0 Then
+                    ' Types the path into the file name box and presses Open / Save.
+                    Dim flags = BindingFlags.NonPublic Or BindingFlags.Instance
+                    DirectCast(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox).Text = FileAnswers.Dequeue()
+                    GetType(FileDialog).GetMethod("OnClickOpenSaveButton", flags).Invoke(dialog, {Nothing, EventArgs.Empty})
+                Else
+                    f.Close()
+                End If
             End If
         Next
     End Sub
