@@ -187,6 +187,18 @@ erret:
 
     End Function
 
+    ''' <summary>
+    ''' The calibration limits follow the chosen drive.
+    ''' </summary>
+    Private Sub tbPathForSave_TextChanged(sender As Object, e As EventArgs) Handles tbPathForSave.TextChanged
+        fGetCurrentLimitValues()
+    End Sub
+
+    Private Sub btnEBDiagInstrct_Click(sender As Object, e As EventArgs) Handles btnEBDiagInstrct.Click
+        frmPopup.gsPicture = "EBDiagInstructions.png"
+        frmPopup.ShowDialog()
+    End Sub
+
     Private Sub tbHorTvl_LostFocus(sender As Object, e As EventArgs) Handles tbHorTvl.LostFocus
         'Check Scorpion EXM's and Hero Pipes for max degrees - don't count with others as some are x2 with Travel plates (Scorpion)
         If CInt(Val(tbHorTvl.Text.ToString)) > 180 And (sMonitorTypeOut = HP_EXM Or sMonitorTypeOut = LANDATRO_HP_EXM) Then

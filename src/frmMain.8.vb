@@ -58,6 +58,7 @@ Partial Public Class frmMain
     Private Sub btnSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
         ipanel = 4
         RefreshPanels(False)
+        fGetCurrentLimitValues()
     End Sub
 
     Private Sub btnPositionDisplay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPositionDisplay.Click

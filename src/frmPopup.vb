@@ -14,7 +14,7 @@ Public Class frmPopup
 
     Private Sub frmPopup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Set gsPicture before showing the form, because Load reads it.
-        PictureBox1.ImageLocation = Application.StartupPath.ToString & "\Resources\" & gsPicture
+        PictureBox1.ImageLocation = System.IO.Path.Combine(Application.StartupPath.ToString, "Resources", gsPicture)
         PictureBox1.Load()
     End Sub
     Private Sub frmPopup_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint

@@ -12,6 +12,7 @@ Friend Module Ui
     Private invoker As Control
     Public ReadOnly Messages As New List(Of String)
     Public ReadOnly FileAnswers As New Queue(Of String)
+    Public ReadOnly Opened As New List(Of Form)
 
     Public Sub Run(ByVal action As Action)
         If invoker Is Nothing Then
@@ -36,8 +37,12 @@ Friend Module Ui
     ''' <summary>The main form as the program creates it, loaded with start.ini.</summary>
     Public Function MainForm() As BrataVan.frmMain
         Dim f As BrataVan.frmMain = Nothing
-        ' The program reads start.ini beside the running executable, which is the test host here.
-        File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "start.ini"), Path.Combine(Application.StartupPath, "start.ini"), True)
+        ' The program reads start.ini and its help picture beside the running executable, which is
+        ' the test host here.
+        For Each name In {"start.ini", Path.Combine("Resources", "EBDiagInstructions.png")}
+            Directory.CreateDirectory(Path.GetDirectoryName(Path.Combine(Application.StartupPath, name)))
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, name), Path.Combine(Application.StartupPath, name), True)
+        Next
         Run(Sub()
                 BrataVan.My.MyProject.Forms.frmMain = Nothing
                 BrataVan.My.MyProject.Forms.frmPackage = Nothing
@@ -71,6 +76,10 @@ Friend Module Ui
                 Else
                     f.Close()
                 End If
+            ElseIf f.Modal AndAlso Not Opened.Contains(f) Then
+                ' Ends the form's modal loop without disposing it, so the test can look at it.
+                Opened.Add(f)
+                f.DialogResult = DialogResult.Cancel
             End If
         Next
     End Sub
