@@ -532,4 +532,129 @@ Partial Public Class frmPackage
         Return sTemp
     End Function
 
+    ''' <summary>
+    ''' Writes config.hex for the chosen package into the chosen folder, as frmMain's Save to USB
+    ''' does for single devices: a #MR_ block for each shown monitor group, then an #IC_ block for
+    ''' each shown device box of that group, or a #PD_ block for a position display.
+    ''' </summary>
+    Private Sub btnSaveCont_Click(sender As System.Object, e As System.EventArgs) Handles btnSaveCont.Click
+        Dim gbGroups() As GroupBox = {gbSidewinder, gbScorpion, gbSkyStream, gbCobra}
+        Dim tbMonitors() As TextBox = {tbSidewinderSerNum, tbScorpionSerNum, tbSkyStreamSerNum, tbCobraSerNum}
+        Dim cbMonitorTerms() As CheckBox = {cbSidewinderT, cbScorpionT, cbSkyStreamMonT, cbCobraT}
+        ' The monitor type byte of each family: the last two characters of frmMain's SIDEWINDER_EXM,
+        ' SCORPION_EXM_7400, SKYSTREAM_7500 and COBRA_EXM_7200SD.
+        Dim sTypes() As String = {"05", "02", "20", "11"}
+        Dim tbDevices(,) As TextBox = {{tbSidewinderDevice1, tbSidewinderDevice2, tbSidewinderDevice3, tbSidewinderDevice4}, _
+            {tbScorpionDevice1, tbScorpionDevice2, tbScorpionDevice3, tbScorpionDevice4}, _
+            {tbSkyStreamDevice1, tbSkyStreamDevice2, tbSkyStreamDevice3, tbSkyStreamDevice4}, _
+            {tbCobraDevice1, tbCobraDevice2, tbCobraDevice3, tbCobraDevice4}}
+        Dim lblDevices(,) As Label = {{lblSidewinderDevice1, lblSidewinderDevice2, lblSidewinderDevice3, lblSidewinderDevice4}, _
+            {lblScorpionDevice1, lblScorpionDevice2, lblScorpionDevice3, lblScorpionDevice4}, _
+            {lblSkyStreamDevice1, lblSkyStreamDevice2, lblSkyStreamDevice3, lblSkyStreamDevice4}, _
+            {lblCobraDevice1, lblCobraDevice2, lblCobraDevice3, lblCobraDevice4}}
+        Dim cbDeviceTerms(,) As CheckBox = {{cbSidewinderTD1, cbSidewinderTD2, cbSidewinderTD3, cbSidewinderTD4}, _
+            {cbScorpionTD1, cbScorpionTD2, cbScorpionTD3, cbScorpionTD4}, _
+            {cbSkyStream1T, cbSkyStream2T, cbSkyStream3T, cbSkyStream4T}, _
+            {cbCobraTD1, cbCobraTD2, cbCobraTD3, cbCobraTD4}}
+        Dim iGroup As Integer
+        Dim iDevice As Integer
+        Dim lSerial As Integer
+        Dim sType As String
+        Dim sComm As String
+        Dim sChanID As String
+        Dim sSysID As String
+
+        ' The file name is appended straight to this text, so the path must end in a separator.
+        If tbPathForSave.Text = "" Then
+            MsgBox("Please select the location for the configuration file." & vbCrLf & "Configuration NOT saved.", MsgBoxStyle.Exclamation)
+            Exit Sub
+        End If
+
+        Try
+            FileOpen(1, tbPathForSave.Text.ToString & "config.hex", OpenMode.Output)
+            Print(1, String.Format(";Created by {0}", My.Application.Info.ProductName.ToString) & vbCrLf)
+            Print(1, ";Part Number: 98381000" & vbCrLf)
+            Print(1, String.Format(";Version {0}", My.Application.Info.Version.ToString) & vbCrLf)
+
+            For iGroup = 0 To 3
+                If gbGroups(iGroup).Visible = True Then
+                    ' Channel and system id come from this monitor's serial, as frmMain computes them.
+                    lSerial = CInt(Val(tbMonitors(iGroup).Text))
+                    sSysID = fReturnByteString((lSerial Mod 254) + 2).Substring(0, 2)
+                    sChanID = fReturnByteString((lSerial Mod 78) + 1).Substring(0, 2)
+
+                    ' A group the Ralneren list titled takes the Ralneren type: RALNEREN_7100, or
+                    ' RALNEREN_ARFF for the "Ralneren 7300 EXM" entry of frmMain's monitor list.
+                    If gbGroups(iGroup).Text = "Ralneren 7100" Then
+                        sType = "05"
+                    ElseIf gbGroups(iGroup).Text = "Ralneren 7300" Then
+                        sType = "06"
+                    Else
+                        sType = sTypes(iGroup)
+                    End If
+                    Print(1, "#MR_" & Format(lSerial, "###0") & vbCrLf)
+                    PrintRecord(";Set monitor to " & gbGroups(iGroup).Text.Trim & ".", "0200A000" & IIf(cbMonitorTerms(iGroup).Checked, "01", "00") & sType)
+                    PrintRadio("01", "01", sChanID, sSysID)
+
+                    For iDevice = 0 To 3
+                        If tbDevices(iGroup, iDevice).Visible = True Then
+                            lSerial = CInt(Val(tbDevices(iGroup, iDevice).Text))
+                            If lblDevices(iGroup, iDevice).Text = "PD Serial Number" Then
+                                ' Written as frmMain writes the position display, in group 1 with
+                                ' source address C0.
+                                Print(1, "#PD_" & Format(lSerial, "###0") & vbCrLf)
+                                PrintRecord(";The next line configures the position display.", "0403A40000050200")
+                                PrintRecord("", "040FA40000050200")
+                                PrintRecord(";The next line configures the position display source address.", "100F8000C0C1C2C3C4C5C6C7C8C9CACBCCCDCECF")
+                                PrintRecord("", "100F9000D0D1D2D3D4D5D6D7D8D9DADBDCDDDEDF")
+                                Print(1, ":00000001FF" & vbCrLf)
+                            Else
+                                ' A handheld is RF only (04). Panel mounts (type 00) and OEM
+                                ' modules (type 01) are RF and CAN, terminated (01) or not (00).
+                                If lblDevices(iGroup, iDevice).Text = "HH Serial Number" Then
+                                    sComm = "04" : sType = "04"
+                                Else
+                                    sComm = IIf(cbDeviceTerms(iGroup, iDevice).Checked, "01", "00")
+                                    sType = IIf(lblDevices(iGroup, iDevice).Text = "PM Serial Number", "00", "01")
+                                End If
+                                Print(1, "#IC_" & Format(lSerial, "###0") & vbCrLf)
+                                PrintRecord(";The next line sets the " & lblDevices(iGroup, iDevice).Text.Replace(" Serial Number", "") & " input control.", "0200A000" & sComm & sType)
+                                ' The first device of a monitor is its primary input control (01),
+                                ' the others are secondaries (02), all in group 1.
+                                PrintRecord(";The next line configures the unit as an input control of group 1.", "040FA40000" & IIf(iDevice = 0, "01", "02") & "0200")
+                                PrintRadio(IIf(sComm = "04", "00", "01"), "02", sChanID, sSysID)
+                            End If
+                        End If
+                    Next
+                End If
+            Next
+            FileClose(1)
+            MsgBox("The configuration file, CONFIG.HEX, was written to the USB drive." & vbCrLf & "You can now use the USB to configure your EXM system.", MsgBoxStyle.OkOnly, "Success")
+        Catch ex As Exception
+            FileClose(1)
+            MsgBox("An error occurred while saving configuration information." & vbCrLf & "Check that the drive you chose is not read-only.", MsgBoxStyle.Exclamation, "Error Writing to USB")
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Prints an optional note line, then the record with ":" in front and its checksum after it.
+    ''' </summary>
+    Private Sub PrintRecord(ByVal sNote As String, ByVal sRecord As String)
+        If sNote <> "" Then Print(1, sNote & vbCrLf)
+        Print(1, ":" & sRecord & fGetCRC(sRecord) & vbCrLf)
+    End Sub
+
+    ''' <summary>
+    ''' The radio records that end a block: gateway (0xA7), channel (0xA8), system id (0xA9), RF
+    ''' server 01 or client 02 (0xAA), then the end record.
+    ''' </summary>
+    Private Sub PrintRadio(ByVal sGateway As String, ByVal sServer As String, ByVal sChanID As String, ByVal sSysID As String)
+        PrintRecord(";For a gateway 0x01 or 0x00 for not gateway to address 0xA7.", "0100A700" & sGateway)
+        PrintRecord(";Write the selected channel to address 0xA8.", "0100A800" & sChanID)
+        PrintRecord(";Write the selected system id to address 0xA9.", "0100A900" & sSysID)
+        PrintRecord(";For a RF server 0x01 or 0x02 for client to address 0xAA.", "0100AA00" & sServer)
+        Print(1, ";End command" & vbCrLf)
+        Print(1, ":00000001FF" & vbCrLf)
+    End Sub
+
 End Class

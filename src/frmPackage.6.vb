@@ -12,7 +12,7 @@ Partial Public Class frmPackage
     'this is called whenever a selected index change occurs in the combo boxes that enable that panel.
     'Take that combo box and get the index value of the combo box. this matches with the enabled items in the
     'combo box and shows, and enables, all of those controls, as needed
-    Private Sub cmbRalneren_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbRalneren.SelectedIndexChanged
+    Private Sub cmbRalneren_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbRalneren.SelectedIndexChanged, cmbRosenbauer.SelectedIndexChanged
         'this function takes this combo box and sets the others to the initialized values, clearing it
         If (cmbRalneren.SelectedIndex <> -1) And ((cmbSidewinder.SelectedIndex <> -1) Or (cmbScorpion.SelectedIndex <> -1) Or (cmbSkyStream.SelectedIndex <> -1) Or (cmbCobra.SelectedIndex <> -1)) Then
             ' Each assignment that changes an index raises that box's SelectedIndexChanged. The
