@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Public Class PackageTests
     ''' <summary>The package window as frmMain's package button opens it, after the program's start.</summary>
     Private Shared Function PackageForm() As BrataVan.frmPackage
@@ -53,11 +51,7 @@ Public Class PackageTests
         For Each l In lines.Skip(3)
             If l.StartsWith("#") Then block = l : records(block) = New List(Of String)
             If Not l.StartsWith(":") Then Continue For
-            Dim sum = 0
-            For i = 1 To l.Length - 2 Step 2
-                sum += Integer.Parse(l.Substring(i, 2), NumberStyles.HexNumber)
-            Next
-            Assert.True(sum Mod 256 = 0, l)
+            Ui.AssertRecordSumsToZero(l)
             records(block).Add(l.Substring(1, l.Length - 3))
         Next
         Assert.Equal({"#MR_100001", "#IC_100002", "#MR_200001", "#IC_200002"}, records.Keys)

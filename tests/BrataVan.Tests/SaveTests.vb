@@ -1,5 +1,3 @@
-Imports System.Globalization
-
 Public Class SaveTests
     ''' <summary>Sets up a monitor, three input controls, an E10F valve with priorities and a position display.</summary>
     Private Shared Function FilledForm(ByVal folder As String) As BrataVan.frmMain
@@ -46,11 +44,7 @@ Public Class SaveTests
         For Each l In lines
             If l.StartsWith("#") Then block = l
             If Not l.StartsWith(":") Then Continue For
-            Dim sum = 0
-            For i = 1 To l.Length - 2 Step 2
-                sum += Integer.Parse(l.Substring(i, 2), NumberStyles.HexNumber)
-            Next
-            Assert.True(sum Mod 256 = 0, l)
+            Ui.AssertRecordSumsToZero(l)
             If l.StartsWith(":0100D200") And block.StartsWith("#IC_") Then priorities(block) = l.Substring(9, 2)
         Next
         Assert.Equal("01", priorities("#IC_1111"))

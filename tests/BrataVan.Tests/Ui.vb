@@ -5,8 +5,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' Runs test code on one UI thread with a message loop, the way the program runs, and answers the
-''' modal boxes it opens: message boxes are recorded and closed, file dialogs get the path set in
-''' FileAnswers.
+''' modal boxes it opens: message boxes are recorded in Messages and closed, file dialogs get the
+''' next path of FileAnswers, and other modal forms are kept in Opened and closed.
 ''' </summary>
 Friend Module Ui
     Private invoker As Control
@@ -52,6 +52,15 @@ Friend Module Ui
         Messages.Clear()
         Return f
     End Function
+
+    ''' <summary>A config.hex data record: its bytes and checksum add up to 0 modulo 256.</summary>
+    Public Sub AssertRecordSumsToZero(ByVal record As String)
+        Dim sum = 0
+        For i = 1 To record.Length - 2 Step 2
+            sum += Integer.Parse(record.Substring(i, 2), Globalization.NumberStyles.HexNumber)
+        Next
+        Assert.True(sum Mod 256 = 0, record)
+    End Sub
 
     Public Function Field(ByVal target As Object, ByVal name As String) As Object
         Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
