@@ -386,7 +386,7 @@ Partial Public Class frmMain
             'controllers, it will function the way the first design meeting directly recommended
             If ValvePriorityComboEnabled(0) Then
                 For i = 1 To 4
-                    If ValvePrioritySelIndex(0) >= ValvePrioritySelIndex(i) Then
+                    If (ValvePrioritySelIndex(0) >= ValvePrioritySelIndex(i)) And (ValvePriorityComboEnabled(i) = True) Then
                         MsgBox("The primary controller should have higher valve priority than all secondary controllers for correct operation. Please fix the priority selections.", MsgBoxStyle.Exclamation)
                         Exit For
                     End If

@@ -54,6 +54,8 @@ Partial Public Class frmMain
         Next
 
         bInFormLoad = False
+        ' During load fComboSelection returned the raw index; apply the start file's monitor type now.
+        Call SetDefaultsForMonitorSelection()
         ipanel = 1
         RefreshPanels(False)
     End Sub

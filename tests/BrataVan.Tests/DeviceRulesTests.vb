@@ -141,5 +141,12 @@ Public Class DeviceRulesTests
         Assert.Equal({"The selected priority is also used by another EXM Controller. Conflicting valve commands could result.",
                       "The primary controller should have higher valve priority than all secondary controllers for correct operation. Please fix the priority selections.",
                       "4th priority is also the UBEC's priority. Conflicting valve commands could result if using a UBEC for controlling this valve."}, Ui.Messages)
+        ' Primary 5th, the only secondary 6th: the absent input controls' slots 3rd, 5th and 6th don't count.
+        Ui.Run(Sub()
+                   Ui.Messages.Clear()
+                   f.cmbSI1ValvePriority.SelectedIndex = 5
+                   f.cmbPIValvePriority.SelectedIndex = 4
+               End Sub)
+        Assert.Empty(Ui.Messages)
     End Sub
 End Class

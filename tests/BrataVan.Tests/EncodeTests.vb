@@ -2,7 +2,7 @@ Imports Microsoft.Win32
 
 Public Class EncodeTests
     Private Const PromptKey As String = "HKEY_CURRENT_USER\Software\Melsarel Brass\EXM Configuration Tool"
-    Private Shared ReadOnly Plain As String() = {";A start file of one valve model", "frmMain,ComboBox,cmbValveModel,Items,Only Valve,0", "frmMain,CheckBox,tbCE,Visible,True"}
+    Private Shared ReadOnly Plain As String() = {";A start file of one monitor type and one valve model", "frmMain,ComboBox,cmbMonType,Items,Test Ralneren ARFF,8", "frmMain,ComboBox,cmbValveModel,Items,Only Valve,0", "frmMain,CheckBox,tbCE,Visible,True"}
 
     Private Shared Function NewPath(ByVal ext As String) As String
         Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ext)
@@ -55,6 +55,9 @@ Public Class EncodeTests
             Dim f = Ui.MainForm()
             Assert.Equal({"Only Valve"}, f.cmbValveModel.Items.Cast(Of Object).Select(Function(o) o.ToString))
             Assert.EndsWith("(" & Path.GetFileName(ini) & ")", f.Text)
+            ' The first monitor item's choice 8 (Ralneren ARFF) gives its own defaults at start.
+            Assert.Equal("1106", Ui.Field(f, "sMonitorTypeOut"))
+            Assert.Equal("165", f.tbVerTravel.Text)
         Finally
             Registry.SetValue(PromptKey, "PromptMode", "N")
         End Try
