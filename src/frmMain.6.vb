@@ -102,11 +102,11 @@ Partial Public Class frmMain
     Private Sub tbValveID_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tbValveID.TextChanged
         Dim iVID As Integer
 
-        iVID = CInt(Val(tbValveID.Text.ToString))
+        Integer.TryParse(tbValveID.Text.ToString, iVID)
         ' The string comparison rejects anything that does not round-trip through Integer.
-        ' Examples are "05" and empty text, because Val("") gives 0 and "0" <> "". Such input is
-        ' reset to "0". Setting "0" raises TextChanged again, but "0" passes, so the reset does
-        ' not loop.
+        ' Examples are "05", empty text and a number past the Integer range: TryParse gives 0 for
+        ' the last two, and "0" differs from their text. Such input is reset to "0". Setting "0"
+        ' raises TextChanged again, but "0" passes, so the reset does not loop.
         If iVID > 15 Or iVID < 0 Or iVID.ToString <> tbValveID.Text.ToString Then
             tbValveID.Text = "0"
             MsgBox("The Valve ID must be between 0 and 15.")

@@ -322,17 +322,24 @@ Partial Public Class frmMain
 
                 ' Each pass reads exactly three fields, so the file must hold whole records. The
                 ' arrays grow by one per record and index 0 stays unused, so records run from 1 to
-                ' endlines.
-                Do While Not EOF(1) ' Loop through the file
-                    lineLocation += 1
-                    ReDim Preserve configurationfile(lineLocation)
-                    ReDim Preserve configurationobject(lineLocation)
-                    ReDim Preserve configurationvalue(lineLocation)
-                    Input(1, configurationfile(lineLocation))
-                    Input(1, configurationobject(lineLocation))
-                    Input(1, configurationvalue(lineLocation))
+                ' endlines. A file that ends inside a record is reported and closed, and nothing
+                ' is applied.
+                Try
+                    Do While Not EOF(1) ' Loop through the file
+                        lineLocation += 1
+                        ReDim Preserve configurationfile(lineLocation)
+                        ReDim Preserve configurationobject(lineLocation)
+                        ReDim Preserve configurationvalue(lineLocation)
+                        Input(1, configurationfile(lineLocation))
+                        Input(1, configurationobject(lineLocation))
+                        Input(1, configurationvalue(lineLocation))
 
-                Loop
+                    Loop
+                Catch Ex As Exception  ' Report error.
+                    MsgBox(Ex.ToString)
+                    FileClose()
+                    Exit Sub
+                End Try
                 FileClose()
                 endlines = lineLocation 'number of lines read
 
@@ -479,10 +486,11 @@ Partial Public Class frmMain
             ' Upper-casing lets "c5" pass and stores it as "C5".
             tb.Text = UCase(tb.Text.ToString)
 
-            ' InStr returns 1 for an empty search string, so the empty check is needed. The length
-            ' check limits matches to two characters.
-            If InStr("C0,C1,C2,C3,C4,C5,C6,C7,C8,C9,CA,CB,CC,CD,CE,CF,D0,D1,D2,D3,D4,D5,D6,D7,D8,D9,DA,DB,DC,DD,DE,DF", _
-                   tb.Text.ToString) < 1 Or tb.Text.ToString = "" Or _
+            ' The text and the list are both set between commas, so only a whole entry matches and
+            ' a two-character fragment such as "0," does not. The length check limits matches to
+            ' two characters.
+            If InStr(",C0,C1,C2,C3,C4,C5,C6,C7,C8,C9,CA,CB,CC,CD,CE,CF,D0,D1,D2,D3,D4,D5,D6,D7,D8,D9,DA,DB,DC,DD,DE,DF,", _
+                   "," & tb.Text.ToString & ",") < 1 Or tb.Text.ToString = "" Or _
                    tb.Text.ToString.Length <> 2 Then
                 MsgBox("The source address value must be between C0 and DF")
             End If
@@ -515,8 +523,8 @@ Partial Public Class frmMain
             tb = sender
             tb.Text = UCase(tb.Text.ToString)
 
-            If InStr("80,81,82,83,84,85,86,87,88,89,8A,8B,8C,8D,8E,8F,90,91,92,93,94,95,96,97,98,99,9A,9B,9C,9D,9E,9F", _
-            tb.Text.ToString) < 1 Or tb.Text.ToString = "" Or _
+            If InStr(",80,81,82,83,84,85,86,87,88,89,8A,8B,8C,8D,8E,8F,90,91,92,93,94,95,96,97,98,99,9A,9B,9C,9D,9E,9F,", _
+            "," & tb.Text.ToString & ",") < 1 Or tb.Text.ToString = "" Or _
             tb.Text.ToString.Length <> 2 Then
                 MsgBox(Prompt:="The source address value must be between 80 and 9F", _
                 Buttons:=vbExclamation)

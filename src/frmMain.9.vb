@@ -40,7 +40,7 @@ Partial Public Class frmMain
         Dim start5 As Integer
 
         Try
-            If Dir(Application.StartupPath.ToString & "\start.ini") <> "" Then 'If start in directory
+            If Dir(sFile) <> "" Then 'If start in directory
 
                 If Not (Security.fverifyChecksum(sFile)) Then 'Verify start file integrity
                     MessageBox.Show("The start file is invalid.  Uninstall and reinstall the program to fix.", "ERROR", MessageBoxButtons.OK, MessageBoxIcon.Warning, _
@@ -195,7 +195,7 @@ Partial Public Class frmMain
                                     End If
                                 End If ' If Not IsNothing(Control)
                             End If ' if ctype Button
-                            If sControlType(iVar1) = "ComboBox" Then
+                            If sControlType(iVar1) = "ComboBox" And sControlProperty(iVar1).ToString = "Items" Then
                                 Dim cCombo As ComboBox
                                 cCombo = Controls(sControlName(iVar1))
                                 If Not IsNothing(cCombo) Then
@@ -278,6 +278,7 @@ Partial Public Class frmMain
                 End
             End If
         Catch ex As Exception
+            FileClose()
             If ex.Message.ToString <> "Could not find any recognizable digits." Then
                 MessageBox.Show(ex.ToString, "Error", MessageBoxButtons.OK, MessageBoxIcon.Warning, _
                                                 MessageBoxDefaultButton.Button1, MessageBoxOptions.ServiceNotification)
@@ -329,7 +330,7 @@ Partial Public Class frmMain
             End If
         End If
 
-        If Not Security.fCreateChecksum(sSaveFile) Then
+        If sSaveFile <> "" AndAlso Not Security.fCreateChecksum(sSaveFile) Then
             MsgBox("There was an error encoding the file.")
         End If
 
@@ -364,23 +365,29 @@ Partial Public Class frmMain
                             MsgBox("The ini checksum is invalid.  The file has likely been tampered with.")
                         End If
 
-                        FileOpen(1, sOpenFile, OpenMode.Input)
-                        FileOpen(2, sSaveFile, OpenMode.Output)
-                        ReDim Preserve sArray(0 To iLoop)
-                        sArray(iLoop) = LineInput(1)
-
-                        Print(2, sArray(iLoop) & " - Checksum. Remove this line if creating a new .ini from this file." & vbNewLine)
-
-                        Do While Not EOF(1)
+                        Try
+                            FileOpen(1, sOpenFile, OpenMode.Input)
+                            FileOpen(2, sSaveFile, OpenMode.Output)
                             ReDim Preserve sArray(0 To iLoop)
                             sArray(iLoop) = LineInput(1)
-                            sArray(iLoop) = Security.fConvertFromHex(sArray(iLoop))
-                            sArray(iLoop) = Security.fUnJumble(sArray(iLoop))
-                            Print(2, sArray(iLoop) & vbNewLine)
-                            iLoop = iLoop + 1
-                        Loop
-                        FileClose(1)
-                        FileClose(2)
+
+                            Print(2, sArray(iLoop) & " - Checksum. Remove this line if creating a new .ini from this file." & vbNewLine)
+
+                            Do While Not EOF(1)
+                                ReDim Preserve sArray(0 To iLoop)
+                                sArray(iLoop) = LineInput(1)
+                                sArray(iLoop) = Security.fConvertFromHex(sArray(iLoop))
+                                sArray(iLoop) = Security.fUnJumble(sArray(iLoop))
+                                Print(2, sArray(iLoop) & vbNewLine)
+                                iLoop = iLoop + 1
+                            Loop
+                            FileClose(1)
+                            FileClose(2)
+                        Catch ex As Exception  ' Report error.
+                            MsgBox(ex.ToString)
+                            FileClose(1)
+                            FileClose(2)
+                        End Try
                     End If
                 End If
             End If

@@ -359,9 +359,9 @@ Partial Public Class frmPackage
 
         '----------------------------------------------
         fPanelResize()
-        ' The height grows by the serial panel's height as it stands after fPanelResize, plus 25
-        ' pixels. The width follows the picture plus 75 pixels.
-        Me.Height = Me.Height + pnlSerNum.Height + 25
+        ' The height is the form's first height plus the serial panel's height as it stands after
+        ' fPanelResize, plus 25 pixels. The width follows the picture plus 75 pixels.
+        Me.Height = giScreenheight + pnlSerNum.Height + 25
         Me.Width = PictureBox1.Width + 75
 
         ' Keeps the form above the bottom of the primary screen's working area. For example, with

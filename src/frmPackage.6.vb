@@ -198,7 +198,7 @@ Partial Public Class frmPackage
 
         'change the height of this form to the original form height, plus height of the panel declared in fPanelResize(),
         ' plus about 25 pixels of spacing at the bottom
-        Me.Height = Me.Height + pnlSerNum.Height + 25
+        Me.Height = giScreenheight + pnlSerNum.Height + 25
 
         'set width of this form to width of picture box (width of window) plus 75
         Me.Width = PictureBox1.Width + 75
@@ -530,7 +530,7 @@ Partial Public Class frmPackage
 
         'call void method containing sizing information. see the function itself for an explanation
         fPanelResize()
-        Me.Height = Me.Height + pnlSerNum.Height + 25
+        Me.Height = giScreenheight + pnlSerNum.Height + 25
         Me.Width = PictureBox1.Width + 75
         If Me.Bottom > Screen.PrimaryScreen.WorkingArea.Height Then
             ' This is the same cap as in the Ralneren handler: the form's bottom ends 15 pixels

@@ -44,4 +44,21 @@ Public Class CustomSettingsTests
         Assert.Equal(saved, opened)
         Assert.Equal("Screen updated with saved settings.", Ui.Messages.Last())
     End Sub
+
+    <Fact>
+    Public Sub OpenReportsAFileEndingInsideARecordAndReleasesIt()
+        Dim f = Ui.MainForm()
+        Dim broken = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+        Dim good = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+        File.WriteAllText(broken, "System.Windows.Forms.TextBox,tbGN, 2" & vbNewLine & "System.Windows.Forms.CheckBox,tbCE" & vbNewLine)
+        Ui.Run(Sub()
+                   Ui.FileAnswers.Enqueue(broken)
+                   f.tsOpen.PerformClick()
+                   Ui.FileAnswers.Enqueue(good)
+                   f.tsSave.PerformClick()
+               End Sub)
+        Assert.Equal(2, Ui.Messages.Count)
+        Assert.DoesNotContain("Screen updated", Ui.Messages(0))
+        Assert.Equal("Custom screen settings saved to " & good, Ui.Messages(1))
+    End Sub
 End Class

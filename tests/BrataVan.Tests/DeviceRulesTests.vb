@@ -111,12 +111,20 @@ Public Class DeviceRulesTests
                    LoseFocus(f, "tbPISourceAddress_LostFocus", f.tbSI1SourceAddress)
                    f.tbPosDSourceAddress.Text = "BF"
                    LoseFocus(f, "tbPosDSourceAddress_LostFocus", f.tbPosDSourceAddress)
+                   ' A piece of the list of addresses is no address.
+                   f.tbMonitorSourceAddress.Text = "0,"
+                   LoseFocus(f, "tbMonitorSourceAddress_LostFocus", f.tbMonitorSourceAddress)
+                   f.tbSI2SourceAddress.Text = "B"
+                   LoseFocus(f, "tbPISourceAddress_LostFocus", f.tbSI2SourceAddress)
+                   f.tbPosDSourceAddress.Text = "0,"
+                   LoseFocus(f, "tbPosDSourceAddress_LostFocus", f.tbPosDSourceAddress)
                End Sub)
         Assert.Equal("81", monitorAddress)
         Assert.Equal("B5", f.tbPISourceAddress.Text)
-        Assert.Equal(4, Ui.Messages.Count)
+        Assert.Equal(7, Ui.Messages.Count)
         Assert.StartsWith("The monitor source address was changed to '81'", Ui.Messages(0))
-        Assert.Equal({"The source address value must be between 80 and 9F", "The source address value must be between A0 and BF", "The source address value must be between C0 and DF"}, Ui.Messages.Skip(1))
+        Dim ranges = {"The source address value must be between 80 and 9F", "The source address value must be between A0 and BF", "The source address value must be between C0 and DF"}
+        Assert.Equal(ranges.Concat(ranges), Ui.Messages.Skip(1))
     End Sub
 
     <Fact>

@@ -2,7 +2,7 @@ Imports Microsoft.Win32
 
 Public Class EncodeTests
     Private Const PromptKey As String = "HKEY_CURRENT_USER\Software\Melsarel Brass\EXM Configuration Tool"
-    Private Shared ReadOnly Plain As String() = {";A start file of one monitor type and one valve model", "frmMain,ComboBox,cmbMonType,Items,Test Ralneren ARFF,8", "frmMain,ComboBox,cmbValveModel,Items,Only Valve,0", "frmMain,CheckBox,tbCE,Visible,True"}
+    Private Shared ReadOnly Plain As String() = {";A start file of one monitor type and one valve model", "frmMain,ComboBox,cmbMonType,Items,Test Ralneren ARFF,8", "frmMain,ComboBox,cmbValveModel,Items,Only Valve,0", "frmMain,ComboBox,cmbValveModel,Visible,True", "frmMain,CheckBox,tbCE,Visible,True"}
 
     Private Shared Function NewPath(ByVal ext As String) As String
         Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ext)

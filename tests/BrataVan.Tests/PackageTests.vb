@@ -63,6 +63,23 @@ Public Class PackageTests
     End Sub
 
     <Fact>
+    Public Sub ChoosingAgainKeepsTheFormHeight()
+        Dim p = PackageForm()
+        Dim heights As New List(Of Integer)
+        Ui.Run(Sub()
+                   For Each cmb In {p.cmbCobra, p.cmbSidewinder}
+                       p.btnClearSelections.PerformClick()
+                       For Each i In {0, 1, 0}
+                           cmb.SelectedIndex = i
+                           heights.Add(p.Height)
+                       Next
+                   Next
+               End Sub)
+        Assert.Equal(heights(0), heights(2))
+        Assert.Equal(heights(3), heights(5))
+    End Sub
+
+    <Fact>
     Public Sub SaveRefusesWithoutFolder()
         Dim p = PackageForm()
         Ui.Run(Sub()
