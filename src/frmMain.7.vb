@@ -557,9 +557,11 @@ Partial Public Class frmMain
         tbtemp.Text = UCase(tbtemp.Text.ToString)
         ' InStr returns the 1-based position of the text inside the list, or 0 when it is absent,
         ' so a result below 1 means not found. The text and the list are both set between commas,
-        ' so only a whole entry matches and a fragment such as "B" or "0," does not. A bad value
-        ' only raises a message: the text is left as typed and focus is not sent back.
-        If InStr(",A0,A1,A2,A3,A4,A5,A6,A7,A8,A9,AA,AB,AC,AD,AE,AF,B0,B1,B2,B3,B4,B5,B6,B7,B8,B9,BA,BB,BC,BD,BE,BF,", "," & tbtemp.Text.ToString & ",") < 1 Or tbtemp.Text.ToString = "" Then
+        ' so only whole entries match and a fragment such as "B" or "0," does not; the length
+        ' check, as in the monitor and position display checks, refuses several entries such as
+        ' "A0,A1". A bad value only raises a message: the text is left as typed and focus is not
+        ' sent back.
+        If InStr(",A0,A1,A2,A3,A4,A5,A6,A7,A8,A9,AA,AB,AC,AD,AE,AF,B0,B1,B2,B3,B4,B5,B6,B7,B8,B9,BA,BB,BC,BD,BE,BF,", "," & tbtemp.Text.ToString & ",") < 1 Or tbtemp.Text.ToString = "" Or tbtemp.Text.ToString.Length <> 2 Then
             MsgBox("The source address value must be between A0 and BF")
         End If
         tbtemp = Nothing

@@ -116,15 +116,19 @@ Public Class DeviceRulesTests
                    LoseFocus(f, "tbMonitorSourceAddress_LostFocus", f.tbMonitorSourceAddress)
                    f.tbSI2SourceAddress.Text = "B"
                    LoseFocus(f, "tbPISourceAddress_LostFocus", f.tbSI2SourceAddress)
+                   f.tbSI3SourceAddress.Text = "A0,A1"
+                   LoseFocus(f, "tbPISourceAddress_LostFocus", f.tbSI3SourceAddress)
                    f.tbPosDSourceAddress.Text = "0,"
                    LoseFocus(f, "tbPosDSourceAddress_LostFocus", f.tbPosDSourceAddress)
                End Sub)
         Assert.Equal("81", monitorAddress)
         Assert.Equal("B5", f.tbPISourceAddress.Text)
-        Assert.Equal(7, Ui.Messages.Count)
+        Assert.Equal(8, Ui.Messages.Count)
         Assert.StartsWith("The monitor source address was changed to '81'", Ui.Messages(0))
-        Dim ranges = {"The source address value must be between 80 and 9F", "The source address value must be between A0 and BF", "The source address value must be between C0 and DF"}
-        Assert.Equal(ranges.Concat(ranges), Ui.Messages.Skip(1))
+        Const monitorRange = "The source address value must be between 80 and 9F"
+        Const inputRange = "The source address value must be between A0 and BF"
+        Const positionRange = "The source address value must be between C0 and DF"
+        Assert.Equal({monitorRange, inputRange, positionRange, monitorRange, inputRange, inputRange, positionRange}, Ui.Messages.Skip(1))
     End Sub
 
     <Fact>
