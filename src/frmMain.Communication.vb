@@ -90,12 +90,12 @@ Partial Public Class frmMain
     Private Function fGetTime() As String
         Dim sTimeString As String
 
-        ' Gives one line: a "%" followed by a four-digit year, then month, day, hour, minute and
-        ' second, ending with CRLF. Month onward use VALVE_PRIORITY_1ST as their format string.
-        sTimeString = "%" & Format(Today.Year, "0000") & "/" & Format(Today.Month, VALVE_PRIORITY_1ST) & "/" & _
-        Format(Today.Day, VALVE_PRIORITY_1ST) & " " & Format(CInt(Val(Now.Hour.ToString)), VALVE_PRIORITY_1ST) & ":" & _
-        Format(CInt(Val(Now.Minute.ToString)), VALVE_PRIORITY_1ST) & ":" & _
-        Format(CInt(Val(Now.Second.ToString)), VALVE_PRIORITY_1ST) & vbCrLf
+        ' Gives one line: a "%" followed by a four-digit year, then two-digit month, day, hour,
+        ' minute and second, ending with CRLF.
+        sTimeString = "%" & Format(Today.Year, "0000") & "/" & Format(Today.Month, "00") & "/" & _
+        Format(Today.Day, "00") & " " & Format(CInt(Val(Now.Hour.ToString)), "00") & ":" & _
+        Format(CInt(Val(Now.Minute.ToString)), "00") & ":" & _
+        Format(CInt(Val(Now.Second.ToString)), "00") & vbCrLf
 
         Return sTimeString
     End Function

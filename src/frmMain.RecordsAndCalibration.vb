@@ -78,10 +78,10 @@ Partial Public Class frmMain
             Case Is <= 15
                 sRET = Hex(iTemp)
                 ' Values below 256 get "00" as their high byte.
-                sRET = "0" & sRET & VALVE_PRIORITY_1ST
+                sRET = "0" & sRET & "00"
             Case 16 To 255
                 sRET = Hex(iTemp)
-                sRET = sRET & VALVE_PRIORITY_1ST
+                sRET = sRET & "00"
             Case 256 To 4095
                 sRET = Hex(iTemp)
                 sTemp = sRET.Substring(sRET.Length - 2, 2)

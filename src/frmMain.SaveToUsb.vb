@@ -126,11 +126,11 @@ Partial Public Class frmMain
             ElseIf Me.sMonitorTypeOut.Substring(0, 2) = "12" Then
                 sCustomerIdent = "04"
             ElseIf Me.sMonitorTypeOut.Substring(0, 2) = "11" Then
-                sCustomerIdent = VALVE_PRIORITY_7TH
+                sCustomerIdent = "06"
             ElseIf Me.sMonitorTypeOut.Substring(0, 2) = "09" Then
-                sCustomerIdent = VALVE_PRIORITY_6TH
+                sCustomerIdent = "05"
             Else
-                sCustomerIdent = VALVE_PRIORITY_1ST
+                sCustomerIdent = "00"
             End If
 
             sToDo = Me.sMonitorTypeOut.Substring(2, 2)
@@ -141,10 +141,9 @@ Partial Public Class frmMain
             Else
                 cmbMonComm.SelectedIndex = 0
             End If
-            ' VALVE_PRIORITY_1ST is used as the format pattern for the comm index. Together with
-            ' the two type characters, the result must give four hex characters, because the
-            ' record declares two bytes.
-            Channel = Format(cmbMonComm.SelectedIndex, VALVE_PRIORITY_1ST) & sToDo
+            ' The comm index is written as two digits. Together with the two type characters, the
+            ' result must give four hex characters, because the record declares two bytes.
+            Channel = Format(cmbMonComm.SelectedIndex, "00") & sToDo
             ConfigOut(1) = ";Set monitor to " & cmbMonType.Text.ToString.Trim & " and " & cmbMonComm.Text.ToString.Trim & "." & vbCrLf
             ' Two bytes at 0x00A0: the comm index, then the monitor type byte.
             ConfigOut(2) = ":0200A000" & Channel
@@ -207,7 +206,7 @@ Partial Public Class frmMain
             If iHSel = -1 Then iHSel = 0 'Make sure the combo box has a selection.
             If iVSel = -1 Then iVSel = 0
             ' Two bytes at 0x00A2: the horizontal speed index, then the vertical one.
-            Channel = Format(iHSel, VALVE_PRIORITY_1ST) & Format(iVSel, VALVE_PRIORITY_1ST)
+            Channel = Format(iHSel, "00") & Format(iVSel, "00")
             ConfigOut(1) = ";The sets the monitor to " & cmbMonHSpeed.Text.ToString.Trim & " horizontal and " & cmbMonMotorSpeed.Text.ToString.Trim & " vertical." & vbCrLf
             ConfigOut(2) = ":0200A200" & Channel
             sToDo = ConfigOut(2)
@@ -411,15 +410,15 @@ Partial Public Class frmMain
 
             ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrPCSN.Text)), "###0") & vbCrLf
             Match = fComboSelection(cmbPIType.Name.ToString, cmbPIType.SelectedIndex)
-            ' Types 5 and 6 send VALVE_PRIORITY_4TH as their type code. Every other type sends its
-            ' own match number.
+            ' Types 5 and 6 send 03 as their type code. Every other type sends its own match
+            ' number.
             If Match = 5 Or Match = 6 Then
-                sToDo = VALVE_PRIORITY_4TH
+                sToDo = "03"
             Else
-                sToDo = Format(Match, VALVE_PRIORITY_1ST)
+                sToDo = Format(Match, "00")
             End If
 
-            Channel = Format(cmbPIComm.SelectedIndex, VALVE_PRIORITY_1ST) & sToDo
+            Channel = Format(cmbPIComm.SelectedIndex, "00") & sToDo
 
             ConfigOut(1) = ";The next line sets primary to " & cmbPIType.Text.ToString.Trim & " and " & cmbPIComm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
@@ -521,16 +520,16 @@ Partial Public Class frmMain
             Next iLoop
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
-            ' The four combinations of reversed horizontal and vertical buttons map to the four
-            ' VALVE_PRIORITY constants, written at 0xD0.
+            ' The four combinations of reversed horizontal and vertical buttons map to 03, 02, 01
+            ' and 00, written at 0xD0.
             If chkPIReverseH.Checked = True And chkPIReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_4TH
+                Channel = "03"
             ElseIf chkPIReverseH.Checked = True And chkPIReverseV.Checked = False Then
-                Channel = VALVE_PRIORITY_3RD
+                Channel = "02"
             ElseIf chkPIReverseH.Checked = False And chkPIReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_2ND
+                Channel = "01"
             Else
-                Channel = VALVE_PRIORITY_1ST
+                Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
             sToDo = ConfigOut(2)
@@ -587,12 +586,11 @@ Partial Public Class frmMain
 
                 'If we are using a valve that will auto-close on stow, configure PIC for terminated bus to provide power for Auto open input.
                 If chkValveTerminated.Checked = True Then
-                    ' Termination on writes VALVE_PRIORITY_2ND at 0xAE and off writes
-                    ' VALVE_PRIORITY_1ST.
-                    Channel = VALVE_PRIORITY_2ND
+                    ' Termination on writes 01 at 0xAE and off writes 00.
+                    Channel = "01"
                     ConfigOut(1) = ";Turn the valve termination on" & vbCrLf
                 Else
-                    Channel = VALVE_PRIORITY_1ST
+                    Channel = "00"
                     ConfigOut(1) = ";Turn the valve termination off" & vbCrLf
                 End If
                 ConfigOut(2) = ":0100AE00" & Channel
@@ -751,7 +749,7 @@ Partial Public Class frmMain
             Match = fComboSelection(cmbSI1Type.Name.ToString, cmbSI1Type.SelectedIndex)
             ' Secondaries always send their match number as the type code. Types 5 and 6 are not
             ' remapped here as they are for the primary.
-            Channel = Format(cmbSI1Comm.SelectedIndex, VALVE_PRIORITY_1ST) & Format(Match, VALVE_PRIORITY_1ST)
+            Channel = Format(cmbSI1Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI1Type.Text.ToString.Trim & " and " & cmbSI1Comm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
             sToDo = ConfigOut(2)
@@ -808,13 +806,13 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
             If chkS1ReverseH.Checked = True And chkS1ReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_4TH
+                Channel = "03"
             ElseIf chkS1ReverseH.Checked = True And chkS1ReverseV.Checked = False Then
-                Channel = VALVE_PRIORITY_3RD
+                Channel = "02"
             ElseIf chkS1ReverseH.Checked = False And chkS1ReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_2ND
+                Channel = "01"
             Else
-                Channel = VALVE_PRIORITY_1ST
+                Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
             sToDo = ConfigOut(2)
@@ -1014,7 +1012,7 @@ Partial Public Class frmMain
 
             ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC2SN.Text)), "###0") & vbCrLf
             Match = fComboSelection(cmbSI2Type.Name.ToString, cmbSI2Type.SelectedIndex)
-            Channel = Format(cmbSI2Comm.SelectedIndex, VALVE_PRIORITY_1ST) & Format(Match, VALVE_PRIORITY_1ST)
+            Channel = Format(cmbSI2Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI2Type.Text.ToString.Trim & " and " & cmbSI2Comm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
             sToDo = ConfigOut(2)
@@ -1068,13 +1066,13 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
             If chkS2ReverseH.Checked = True And chkS2ReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_4TH
+                Channel = "03"
             ElseIf chkS2ReverseH.Checked = True And chkS2ReverseV.Checked = False Then
-                Channel = VALVE_PRIORITY_3RD
+                Channel = "02"
             ElseIf chkS2ReverseH.Checked = False And chkS2ReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_2ND
+                Channel = "01"
             Else
-                Channel = VALVE_PRIORITY_1ST
+                Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
             sToDo = ConfigOut(2)
@@ -1271,7 +1269,7 @@ Partial Public Class frmMain
 
             ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC3SN.Text)), "###0") & vbCrLf
             Match = fComboSelection(cmbSI3Type.Name.ToString, cmbSI3Type.SelectedIndex)
-            Channel = Format(cmbSI3Comm.SelectedIndex, VALVE_PRIORITY_1ST) & Format(Match, VALVE_PRIORITY_1ST)
+            Channel = Format(cmbSI3Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI3Type.Text.ToString.Trim & " and " & cmbSI3Comm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
             sToDo = ConfigOut(2)
@@ -1326,13 +1324,13 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
             If chkS3ReverseH.Checked = True And chkS3ReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_4TH
+                Channel = "03"
             ElseIf chkS3ReverseH.Checked = True And chkS3ReverseV.Checked = False Then
-                Channel = VALVE_PRIORITY_3RD
+                Channel = "02"
             ElseIf chkS3ReverseH.Checked = False And chkS3ReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_2ND
+                Channel = "01"
             Else
-                Channel = VALVE_PRIORITY_1ST
+                Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
             sToDo = ConfigOut(2)
@@ -1533,7 +1531,7 @@ Partial Public Class frmMain
             ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC4SN.Text)), "###0") & vbCrLf
             ConfigOut(1) = ";The next line configures the fourth secondary controller settings." & vbCrLf
             Match = fComboSelection(cmbSI4Type.Name.ToString, cmbSI4Type.SelectedIndex)
-            Channel = Format(cmbSI4Comm.SelectedIndex, VALVE_PRIORITY_1ST) & Format(Match, VALVE_PRIORITY_1ST)
+            Channel = Format(cmbSI4Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI4Type.Text.ToString.Trim & " and " & cmbSI4Comm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
             sToDo = ConfigOut(2)
@@ -1586,13 +1584,13 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
             If chkS4ReverseH.Checked = True And chkS4ReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_4TH
+                Channel = "03"
             ElseIf chkS4ReverseH.Checked = True And chkS4ReverseV.Checked = False Then
-                Channel = VALVE_PRIORITY_3RD
+                Channel = "02"
             ElseIf chkS4ReverseH.Checked = False And chkS4ReverseV.Checked = True Then
-                Channel = VALVE_PRIORITY_2ND
+                Channel = "01"
             Else
-                Channel = VALVE_PRIORITY_1ST
+                Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
             sToDo = ConfigOut(2)

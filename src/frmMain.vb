@@ -138,23 +138,6 @@ Partial Public Class frmMain
 
     Const RFOEMMsg As String = "WARNING: The 7073 OEM interface modules have no RF capability. Therefore while selecting RF with 7073 modules is possible, it will have no effect. ONLY 7070 OEM interface modules with a 7061 RF module installed or 7072 OEM interface modules are RF capable when RF is selected here. "
 
-    ''' <summary>
-    ''' Priorities are zero-based and zero-padded to two characters, so the Nth priority is N-1. For
-    ''' example, the 1st is "00", the 5th is "04" and the 8th is "07".
-    ''' </summary>
-    Const VALVE_PRIORITY_1ST As String = "00"
-    Const VALVE_PRIORITY_2ND As String = "01"
-    Const VALVE_PRIORITY_3RD As String = "02"
-    Const VALVE_PRIORITY_4TH As String = "03"
-    Const VALVE_PRIORITY_5TH As String = "04"
-    Const VALVE_PRIORITY_6TH As String = "05"
-    Const VALVE_PRIORITY_7TH As String = "06"
-    Const VALVE_PRIORITY_8TH As String = "07"
-    ''' <summary>
-    ''' The default has the same value as VALVE_PRIORITY_5TH ("04"). Changing one of them does not
-    ''' change the other.
-    ''' </summary>
-    Const VALVE_PRIORITY_DEFAULT As String = "04"
 
 #End Region
 
