@@ -147,12 +147,10 @@ Partial Public Class frmMain
             ConfigOut(1) = ";Set monitor to " & cmbMonType.Text.ToString.Trim & " and " & cmbMonComm.Text.ToString.Trim & "." & vbCrLf
             ' Two bytes at 0x00A0: the comm index, then the monitor type byte.
             ConfigOut(2) = ":0200A000" & Channel
-            sToDo = ConfigOut(2)
             ' The checksum is computed over the finished record text without its CRLF. Any later
             ' change to the record text would not be covered by the appended value, so every edit
             ' must come before this call.
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
 
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
@@ -162,9 +160,7 @@ Partial Public Class frmMain
             ' One byte at 0xAF carrying the customer identifier chosen from the monitor type
             ' above.
             ConfigOut(2) = ":0100AF00" & sCustomerIdent
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -179,9 +175,7 @@ Partial Public Class frmMain
             If Val(tbHorTvl.Text.ToString) > 340 Then Channel = "FFFF"
             ConfigOut(1) = ";This sets monitor horizontal travel to " & tbHorTvl.Text.ToString & " degrees." & vbCrLf
             ConfigOut(2) = ":02008400" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
 
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -191,9 +185,7 @@ Partial Public Class frmMain
             If Val(tbVerTravel.Text.ToString) > 340 Then Channel = "FFFF"
             ConfigOut(1) = ";This sets the monitor vertical travel to " & tbVerTravel.Text.ToString & " degrees." & vbCrLf
             ConfigOut(2) = ":02009200" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -209,9 +201,7 @@ Partial Public Class frmMain
             Channel = Format(iHSel, "00") & Format(iVSel, "00")
             ConfigOut(1) = ";The sets the monitor to " & cmbMonHSpeed.Text.ToString.Trim & " horizontal and " & cmbMonMotorSpeed.Text.ToString.Trim & " vertical." & vbCrLf
             ConfigOut(2) = ":0200A200" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -227,9 +217,7 @@ Partial Public Class frmMain
                     ConfigOut(1) = ";Configured secure setup mode setting off." & vbCrLf
                     ConfigOut(2) = ":02008A000000"
                 End If
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -246,18 +234,14 @@ Partial Public Class frmMain
                         Case 1
                             ConfigOut(1) = ";Configure valve model in the monitor as E3F or E4F." & vbCrLf
                             ConfigOut(2) = ":0100D00001"
-                            sToDo = ConfigOut(2)
-                            sTemp = fGetCRC(sToDo)
-                            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                             For iLoop = 1 To 2
                                 Print(1, ConfigOut(iLoop))
                             Next iLoop
                         Case 4
                             ConfigOut(1) = ";Configure valve model in the monitor as E10F or E11F." & vbCrLf
                             ConfigOut(2) = ":0100D00001"
-                            sToDo = ConfigOut(2)
-                            sTemp = fGetCRC(sToDo)
-                            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                             For iLoop = 1 To 2
                                 Print(1, ConfigOut(iLoop))
                             Next iLoop
@@ -268,9 +252,7 @@ Partial Public Class frmMain
                     Channel = fReturnByteString(Val(tbValveID.Text.ToString))
                     Channel = Mid(Channel, 1, 2)
                     ConfigOut(2) = ":0100D100" & Channel
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
@@ -279,9 +261,7 @@ Partial Public Class frmMain
                     ' off.
                     ConfigOut(1) = ";Erase valve model in the monitor because auto-close on stow was not selected." & vbCrLf
                     ConfigOut(2) = ":0100D000FF"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
@@ -312,26 +292,18 @@ Partial Public Class frmMain
             ' the data byte "01". The record stays one byte only while the value is a single
             ' digit.
             ConfigOut(3) = ":0100A7000" & Trim(Str(iSelTemp))
-            sToDo = ConfigOut(3)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(3) = ConfigOut(3) & sTemp & vbCrLf
+            ConfigOut(3) = ConfigOut(3) & fGetCRC(ConfigOut(3)) & vbCrLf
             ConfigOut(4) = ";Write the selected channel to address 0xA8." & vbCrLf
             ConfigOut(5) = ":0100A800" & ldChanID
-            sToDo = ConfigOut(5)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(5) = ConfigOut(5) & sTemp & vbCrLf
+            ConfigOut(5) = ConfigOut(5) & fGetCRC(ConfigOut(5)) & vbCrLf
             ConfigOut(6) = ";Write the selected system id to address 0xA9." & vbCrLf
             ConfigOut(7) = ":0100A900" & ldSysID
-            sToDo = ConfigOut(7)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(7) = ConfigOut(7) & sTemp & vbCrLf
+            ConfigOut(7) = ConfigOut(7) & fGetCRC(ConfigOut(7)) & vbCrLf
             ConfigOut(8) = ";For a RF server 0x01 or 0x02 for client to address 0xAA." & vbCrLf
             ' The monitor is always written as the RF server (01).
             bGateway = 1
             ConfigOut(9) = ":0100AA000" & Trim(Str(bGateway))
-            sToDo = ConfigOut(9)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(9) = ConfigOut(9) & sTemp & vbCrLf
+            ConfigOut(9) = ConfigOut(9) & fGetCRC(ConfigOut(9)) & vbCrLf
             For iLoop = 1 To 9
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -344,9 +316,7 @@ Partial Public Class frmMain
                 ' "0". Group 1 gives "00" and group 16 gives "0F". Group 17 would give "010",
                 ' which no longer fits the one-byte count.
                 ConfigOut(11) = ":010FA7000" & Hex(Trim$(Str(Val(tbGN.Text.ToString) - 1)))
-                sToDo = ConfigOut(11)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(11) = ConfigOut(11) & sTemp & vbCrLf
+                ConfigOut(11) = ConfigOut(11) & fGetCRC(ConfigOut(11)) & vbCrLf
                 For iLoop = 10 To 11
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -356,9 +326,7 @@ Partial Public Class frmMain
                 ' exactly two hex characters to match the one-byte count.
                 ConfigOut(10) = ";The next line configures the monitor source address to " & tbMonitorSourceAddress.Text.ToString.Trim & "." & vbCrLf
                 ConfigOut(11) = ":010F8000" & tbMonitorSourceAddress.Text.ToString.Trim
-                sToDo = ConfigOut(11)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(11) = ConfigOut(11) & sTemp & vbCrLf
+                ConfigOut(11) = ConfigOut(11) & fGetCRC(ConfigOut(11)) & vbCrLf
                 For iLoop = 10 To 11
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -374,9 +342,7 @@ Partial Public Class frmMain
                 sToDo = "FF"  'Choose unSupervised mode
             End If
             ConfigOut(11) = ":0100D200" & sToDo
-            sToDo = ConfigOut(11)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(11) = ConfigOut(11) & sTemp & vbCrLf
+            ConfigOut(11) = ConfigOut(11) & fGetCRC(ConfigOut(11)) & vbCrLf
             For iLoop = 10 To 11
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -422,9 +388,7 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets primary to " & cmbPIType.Text.ToString.Trim & " and " & cmbPIComm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -432,9 +396,7 @@ Partial Public Class frmMain
                 ConfigOut(1) = ";The next line configures the input control source address to " & tbPISourceAddress.Text.ToString.Trim & "." & vbCrLf
                 ' Same two-hex-character rule as the monitor source address.
                 ConfigOut(2) = ":010F8000" & tbPISourceAddress.Text.ToString.Trim
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -459,9 +421,7 @@ Partial Public Class frmMain
                 ConfigOut(2) = ":0100AF0000"
             End If
             ConfigOut(1) = ConfigOut(1) & "." & vbCrLf
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -472,9 +432,7 @@ Partial Public Class frmMain
             If Match <> 4 Then
                 ConfigOut(1) = ";The next line sets the input control so that it will not go into sleep mode." & vbCrLf
                 ConfigOut(2) = ":0101000000"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -482,9 +440,7 @@ Partial Public Class frmMain
             Else
                 ConfigOut(1) = ";The next line sets the input control so that it will sleep after 5 minutes." & vbCrLf
                 ConfigOut(2) = ":0101000005"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -511,9 +467,7 @@ Partial Public Class frmMain
             ' built as in the monitor's group record. This record is written whether or not tbGN
             ' is visible. An empty group box gives Hex(-1), which is more than one byte.
             ConfigOut(2) = ":040FA4000001020" & Hex(Trim$(Str(Val(tbGN.Text.ToString) - 1)))
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             ConfigOut(3) = ":00000001FF" & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -532,9 +486,7 @@ Partial Public Class frmMain
                 Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -549,9 +501,7 @@ Partial Public Class frmMain
                 sConfigKit = "04"
             End If
             ConfigOut(2) = ":0100D200" & sConfigKit
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -562,9 +512,7 @@ Partial Public Class frmMain
             Channel = Mid(Channel, 1, 2)
             ' The id keeps only its first two characters, to fit the one-byte record at 0xA2.
             ConfigOut(2) = ":0100A200" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -577,9 +525,7 @@ Partial Public Class frmMain
                 Channel = fReturnByteString(Val(tbValveID.Text.ToString))
                 Channel = Mid(Channel, 1, 2)
                 ConfigOut(2) = ":0100D100" & Channel
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -594,9 +540,7 @@ Partial Public Class frmMain
                     ConfigOut(1) = ";Turn the valve termination off" & vbCrLf
                 End If
                 ConfigOut(2) = ":0100AE00" & Channel
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -611,36 +555,28 @@ Partial Public Class frmMain
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 2
                         ConfigOut(1) = ";Configure valve model as UICS2 CAF Controller." & vbCrLf
                         ConfigOut(2) = ":0100AC0002"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 3
                         ConfigOut(1) = ";Valve E3F, E4F, E10F, or E11F - Auto Close/ Auto Open." & vbCrLf
                         ConfigOut(2) = ":0100AC0003"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 4
                         ConfigOut(1) = ";Configure valve model as E10F or E11F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
@@ -655,18 +591,14 @@ Partial Public Class frmMain
                 If chkValveClose.Checked = True Then
                     ConfigOut(1) = ";Configure valve to close on stow setting on." & vbCrLf
                     ConfigOut(2) = ":0100AB0001"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
                 Else
                     ConfigOut(1) = ";Configure valve to close on stow setting off." & vbCrLf
                     ConfigOut(2) = ":0100AB0000"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
@@ -696,28 +628,20 @@ Partial Public Class frmMain
                 End If
                 ConfigOut(2) = ";For a gateway 0x01 or 0x00 for not gateway to address 0xA7." & vbCrLf
                 ConfigOut(3) = ":0100A7000" & Trim(Str(bGateway))
-                sToDo = ConfigOut(3)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(3) = ConfigOut(3) & sTemp & vbCrLf
+                ConfigOut(3) = ConfigOut(3) & fGetCRC(ConfigOut(3)) & vbCrLf
                 ConfigOut(4) = ";Write the selected channel to address 0xA8." & vbCrLf
                 ConfigOut(5) = ":0100A800" & ldChanID
-                sToDo = ConfigOut(5)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(5) = ConfigOut(5) & sTemp & vbCrLf
+                ConfigOut(5) = ConfigOut(5) & fGetCRC(ConfigOut(5)) & vbCrLf
                 ConfigOut(6) = ";Write the selected system id to address 0xA9." & vbCrLf
                 ConfigOut(7) = ":0100A900" & ldSysID
-                sToDo = ConfigOut(7)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(7) = ConfigOut(7) & sTemp & vbCrLf
+                ConfigOut(7) = ConfigOut(7) & fGetCRC(ConfigOut(7)) & vbCrLf
                 ConfigOut(8) = ";For a RF server 0x01 or 0x02 for client to address 0xAA." & vbCrLf
                 ' Input controls are always written as RF clients (02), and the monitor is always
                 ' the server (01). Both sides take channel and system id from the same ldChanID
                 ' and ldSysID.
                 bGateway = 2
                 ConfigOut(9) = ":0100AA000" & Trim$(Str(bGateway))
-                sToDo = ConfigOut(9)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(9) = ConfigOut(9) & sTemp & vbCrLf
+                ConfigOut(9) = ConfigOut(9) & fGetCRC(ConfigOut(9)) & vbCrLf
                 ConfigOut(10) = ";End command" & vbCrLf
                 ConfigOut(11) = ":00000001FF" & vbCrLf
 
@@ -752,9 +676,7 @@ Partial Public Class frmMain
             Channel = Format(cmbSI1Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI1Type.Text.ToString.Trim & " and " & cmbSI1Comm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -762,9 +684,7 @@ Partial Public Class frmMain
             ' The 02 role byte marks a secondary. The group byte follows the same 1..16 rule as
             ' the other group records.
             ConfigOut(2) = ":040FA4000002020" & Hex(Trim$(Str(Val(tbGN.Text.ToString) - 1)))
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             ConfigOut(3) = ":00000001FF" & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -772,9 +692,7 @@ Partial Public Class frmMain
             If True Then
                 ConfigOut(1) = ";The next line configures the input control source address to " & tbSI1SourceAddress.Text.ToString.Trim & "." & vbCrLf
                 ConfigOut(2) = ":010F8000" & tbSI1SourceAddress.Text.ToString.Trim
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -797,9 +715,7 @@ Partial Public Class frmMain
                 ConfigOut(2) = ":0100AF0000"
             End If
             ConfigOut(1) = ConfigOut(1) & "." & vbCrLf
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -815,9 +731,7 @@ Partial Public Class frmMain
                 Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -831,9 +745,7 @@ Partial Public Class frmMain
                 sConfigKit = "04"
             End If
             ConfigOut(2) = ":0100D200" & sConfigKit
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -844,9 +756,7 @@ Partial Public Class frmMain
             If Match <> 4 Then
                 ConfigOut(1) = ";The next line sets the input control so that it will not go into sleep mode." & vbCrLf
                 ConfigOut(2) = ":0101000000"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -854,9 +764,7 @@ Partial Public Class frmMain
             Else
                 ConfigOut(1) = ";The next line sets the input control so that it will sleep after 5 minutes." & vbCrLf
                 ConfigOut(2) = ":0101000005"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -874,9 +782,7 @@ Partial Public Class frmMain
             Channel = fReturnByteString(Val(tbValveID.Text.ToString))
             Channel = Mid(Channel, 1, 2)
             ConfigOut(2) = ":0100A200" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -887,36 +793,28 @@ Partial Public Class frmMain
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 2
                         ConfigOut(1) = ";Configure valve model as UICS2 CAF Controller." & vbCrLf
                         ConfigOut(2) = ":0100AC0002"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 3
                         ConfigOut(1) = ";Valve E3F, E4F, E10F, E11F - Auto Close/ Auto Open." & vbCrLf
                         ConfigOut(2) = ":0100AC0003"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 4
                         ConfigOut(1) = ";Configure valve model as E10F or E11F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
@@ -930,18 +828,14 @@ Partial Public Class frmMain
                 If chkValveClose.Checked = True Then
                     ConfigOut(1) = ";Configure valve to close on stow setting on." & vbCrLf
                     ConfigOut(2) = ":0100AB0001"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
                 Else
                     ConfigOut(1) = ";Configure valve to close on stow setting off." & vbCrLf
                     ConfigOut(2) = ":0100AB0000"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
@@ -968,25 +862,17 @@ Partial Public Class frmMain
                 End If
                 ConfigOut(2) = ";For a gateway 0x01 or 0x00 for not gateway to address 0xA7." & vbCrLf
                 ConfigOut(3) = ":0100A7000" & Trim(Str(bGateway))
-                sToDo = ConfigOut(3)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(3) = ConfigOut(3) & sTemp & vbCrLf
+                ConfigOut(3) = ConfigOut(3) & fGetCRC(ConfigOut(3)) & vbCrLf
                 ConfigOut(4) = ";Write the selected channel to address 0xA8." & vbCrLf
                 ConfigOut(5) = ":0100A800" & ldChanID
-                sToDo = ConfigOut(5)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(5) = ConfigOut(5) & sTemp & vbCrLf
+                ConfigOut(5) = ConfigOut(5) & fGetCRC(ConfigOut(5)) & vbCrLf
                 ConfigOut(6) = ";Write the selected system id to address 0xA9." & vbCrLf
                 ConfigOut(7) = ":0100A900" & ldSysID
-                sToDo = ConfigOut(7)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(7) = ConfigOut(7) & sTemp & vbCrLf
+                ConfigOut(7) = ConfigOut(7) & fGetCRC(ConfigOut(7)) & vbCrLf
                 ConfigOut(8) = ";For a RF server 0x01 or 0x02 for client to address 0xAA." & vbCrLf
                 bGateway = 2
                 ConfigOut(9) = ":0100AA000" & Trim$(Str(bGateway))
-                sToDo = ConfigOut(9)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(9) = ConfigOut(9) & sTemp & vbCrLf
+                ConfigOut(9) = ConfigOut(9) & fGetCRC(ConfigOut(9)) & vbCrLf
                 ConfigOut(10) = ";End command" & vbCrLf
                 ConfigOut(11) = ":00000001FF" & vbCrLf
                 For iLoop = 1 To 11
@@ -1015,17 +901,13 @@ Partial Public Class frmMain
             Channel = Format(cmbSI2Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI2Type.Text.ToString.Trim & " and " & cmbSI2Comm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
             ConfigOut(1) = ";The next line configures the unit as a secondary input control." & vbCrLf
             ConfigOut(2) = ":040FA4000002020" & Hex(Trim$(Str(Val(tbGN.Text.ToString) - 1)))
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             ConfigOut(3) = ":00000001FF" & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1033,9 +915,7 @@ Partial Public Class frmMain
             If True Then
                 ConfigOut(1) = ";The next line configures the input control source address to " & tbSI2SourceAddress.Text.ToString.Trim & "." & vbCrLf
                 ConfigOut(2) = ":010F8000" & tbSI2SourceAddress.Text.ToString.Trim
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -1057,9 +937,7 @@ Partial Public Class frmMain
                 ConfigOut(2) = ":0100AF0000"
             End If
             ConfigOut(1) = ConfigOut(1) & "." & vbCrLf
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1075,9 +953,7 @@ Partial Public Class frmMain
                 Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1090,9 +966,7 @@ Partial Public Class frmMain
                 sConfigKit = "04"
             End If
             ConfigOut(2) = ":0100D200" & sConfigKit
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1101,9 +975,7 @@ Partial Public Class frmMain
             If Match <> 4 Then
                 ConfigOut(1) = ";The next line sets the input control so that it will not go into sleep mode." & vbCrLf
                 ConfigOut(2) = ":0101000000"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -1111,9 +983,7 @@ Partial Public Class frmMain
             Else
                 ConfigOut(1) = ";The next line sets the input control so that it will sleep after 5 minutes." & vbCrLf
                 ConfigOut(2) = ":0101000005"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -1125,36 +995,28 @@ Partial Public Class frmMain
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 2
                         ConfigOut(1) = ";Configure valve model as UICS2 CAF Controller." & vbCrLf
                         ConfigOut(2) = ":0100AC0002"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 3
                         ConfigOut(1) = ";Valve E3F, E4F, E10F, or E11F - Auto Close/ Auto Open." & vbCrLf
                         ConfigOut(2) = ":0100AC0003"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 4
                         ConfigOut(1) = ";Configure valve model as E10F or E11F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
@@ -1175,9 +1037,7 @@ Partial Public Class frmMain
             Channel = fReturnByteString(Val(tbValveID.Text.ToString))
             Channel = Mid(Channel, 1, 2)
             ConfigOut(2) = ":0100A200" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1188,18 +1048,14 @@ Partial Public Class frmMain
                 If chkValveClose.Checked = True Then
                     ConfigOut(1) = ";Configure valve to close on stow setting on." & vbCrLf
                     ConfigOut(2) = ":0100AB0001"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
                 Else
                     ConfigOut(1) = ";Configure valve to close on stow setting off." & vbCrLf
                     ConfigOut(2) = ":0100AB0000"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
@@ -1224,25 +1080,17 @@ Partial Public Class frmMain
                 End If
                 ConfigOut(2) = ";For a gateway 0x01 or 0x00 for not gateway to address 0xA7." & vbCrLf
                 ConfigOut(3) = ":0100A7000" & Trim(Str(bGateway))
-                sToDo = ConfigOut(3)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(3) = ConfigOut(3) & sTemp & vbCrLf
+                ConfigOut(3) = ConfigOut(3) & fGetCRC(ConfigOut(3)) & vbCrLf
                 ConfigOut(4) = ";Write the selected channel to address 0xA8." & vbCrLf
                 ConfigOut(5) = ":0100A800" & ldChanID
-                sToDo = ConfigOut(5)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(5) = ConfigOut(5) & sTemp & vbCrLf
+                ConfigOut(5) = ConfigOut(5) & fGetCRC(ConfigOut(5)) & vbCrLf
                 ConfigOut(6) = ";Write the selected system id to address 0xA9." & vbCrLf
                 ConfigOut(7) = ":0100A900" & ldSysID
-                sToDo = ConfigOut(7)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(7) = ConfigOut(7) & sTemp & vbCrLf
+                ConfigOut(7) = ConfigOut(7) & fGetCRC(ConfigOut(7)) & vbCrLf
                 ConfigOut(8) = ";For a RF server 0x01 or 0x02 for client to address 0xAA." & vbCrLf
                 bGateway = 2
                 ConfigOut(9) = ":0100AA000" & Trim$(Str(bGateway))
-                sToDo = ConfigOut(9)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(9) = ConfigOut(9) & sTemp & vbCrLf
+                ConfigOut(9) = ConfigOut(9) & fGetCRC(ConfigOut(9)) & vbCrLf
                 ConfigOut(10) = ";End command" & vbCrLf
                 ConfigOut(11) = ":00000001FF" & vbCrLf
                 For iLoop = 1 To 11
@@ -1272,17 +1120,13 @@ Partial Public Class frmMain
             Channel = Format(cmbSI3Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI3Type.Text.ToString.Trim & " and " & cmbSI3Comm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
             ConfigOut(1) = ";The next line configures the unit as a secondary input control." & vbCrLf
             ConfigOut(2) = ":040FA4000002020" & Hex(Trim$(Str(Val(tbGN.Text.ToString) - 1)))
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             ConfigOut(3) = ":00000001FF" & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1290,9 +1134,7 @@ Partial Public Class frmMain
             If True Then
                 ConfigOut(1) = ";The next line configures the input control source address to " & tbSI3SourceAddress.Text.ToString.Trim & "." & vbCrLf
                 ConfigOut(2) = ":010F8000" & tbSI3SourceAddress.Text.ToString.Trim
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -1315,9 +1157,7 @@ Partial Public Class frmMain
                 ConfigOut(2) = ":0100AF0000"
             End If
             ConfigOut(1) = ConfigOut(1) & "." & vbCrLf
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1333,9 +1173,7 @@ Partial Public Class frmMain
                 Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1348,9 +1186,7 @@ Partial Public Class frmMain
                 sConfigKit = "04"
             End If
             ConfigOut(2) = ":0100D200" & sConfigKit
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1359,9 +1195,7 @@ Partial Public Class frmMain
             If Match <> 4 Then
                 ConfigOut(1) = ";The next line sets the input control so that it will not go into sleep mode." & vbCrLf
                 ConfigOut(2) = ":0101000000"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -1369,9 +1203,7 @@ Partial Public Class frmMain
             Else
                 ConfigOut(1) = ";The next line sets the input control so that it will sleep after 5 minutes." & vbCrLf
                 ConfigOut(2) = ":0101000005"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -1383,36 +1215,28 @@ Partial Public Class frmMain
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 2
                         ConfigOut(1) = ";Configure valve model as UICS2 CAF Controller." & vbCrLf
                         ConfigOut(2) = ":0100AC0002"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 3
                         ConfigOut(1) = ";Valve E3F, E4F, E10F, or E11F - Auto Close/ Auto Open." & vbCrLf
                         ConfigOut(2) = ":0100AC0003"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 4
                         ConfigOut(1) = ";Configure valve model as E10F or E11F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
@@ -1433,9 +1257,7 @@ Partial Public Class frmMain
             Channel = fReturnByteString(Val(tbValveID.Text.ToString))
             Channel = Mid(Channel, 1, 2)
             ConfigOut(2) = ":0100A200" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1446,18 +1268,14 @@ Partial Public Class frmMain
                 If chkValveClose.Checked = True Then
                     ConfigOut(1) = ";Configure valve to close on stow setting on." & vbCrLf
                     ConfigOut(2) = ":0100AB0001"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
                 Else
                     ConfigOut(1) = ";Configure valve to close on stow setting off." & vbCrLf
                     ConfigOut(2) = ":0100AB0000"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
@@ -1482,25 +1300,17 @@ Partial Public Class frmMain
                 End If
                 ConfigOut(2) = ";For a gateway 0x01 or 0x00 for not gateway to address 0xA7." & vbCrLf
                 ConfigOut(3) = ":0100A7000" & Trim(Str(bGateway))
-                sToDo = ConfigOut(3)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(3) = ConfigOut(3) & sTemp & vbCrLf
+                ConfigOut(3) = ConfigOut(3) & fGetCRC(ConfigOut(3)) & vbCrLf
                 ConfigOut(4) = ";Write the selected channel to address 0xA8." & vbCrLf
                 ConfigOut(5) = ":0100A800" & ldChanID
-                sToDo = ConfigOut(5)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(5) = ConfigOut(5) & sTemp & vbCrLf
+                ConfigOut(5) = ConfigOut(5) & fGetCRC(ConfigOut(5)) & vbCrLf
                 ConfigOut(6) = ";Write the selected system id to address 0xA9." & vbCrLf
                 ConfigOut(7) = ":0100A900" & ldSysID
-                sToDo = ConfigOut(7)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(7) = ConfigOut(7) & sTemp & vbCrLf
+                ConfigOut(7) = ConfigOut(7) & fGetCRC(ConfigOut(7)) & vbCrLf
                 ConfigOut(8) = ";For a RF server 0x01 or 0x02 for client to address 0xAA." & vbCrLf
                 bGateway = 2
                 ConfigOut(9) = ":0100AA000" & Trim$(Str(bGateway))
-                sToDo = ConfigOut(9)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(9) = ConfigOut(9) & sTemp & vbCrLf
+                ConfigOut(9) = ConfigOut(9) & fGetCRC(ConfigOut(9)) & vbCrLf
                 ConfigOut(10) = ";End command" & vbCrLf
                 ConfigOut(11) = ":00000001FF" & vbCrLf
                 For iLoop = 1 To 11
@@ -1534,17 +1344,13 @@ Partial Public Class frmMain
             Channel = Format(cmbSI4Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI4Type.Text.ToString.Trim & " and " & cmbSI4Comm.Text.ToString.Trim & vbCrLf
             ConfigOut(2) = ":0200A000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
             ConfigOut(1) = ";The next line configures the unit as a secondary input control." & vbCrLf
             ConfigOut(2) = ":040FA4000002020" & Hex(Trim$(Str(Val(tbGN.Text.ToString) - 1)))
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             ConfigOut(3) = ":00000001FF" & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1552,9 +1358,7 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line configures the input control source address to " & tbSI4SourceAddress.Text.ToString.Trim & "." & vbCrLf
             ConfigOut(2) = ":010F8000" & tbSI4SourceAddress.Text.ToString.Trim
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1575,9 +1379,7 @@ Partial Public Class frmMain
                 ConfigOut(2) = ":0100AF0000"
             End If
             ConfigOut(1) = ConfigOut(1) & "." & vbCrLf
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1593,9 +1395,7 @@ Partial Public Class frmMain
                 Channel = "00"
             End If
             ConfigOut(2) = ":0100D000" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1608,9 +1408,7 @@ Partial Public Class frmMain
                 sConfigKit = "04"
             End If
             ConfigOut(2) = ":0100D200" & sConfigKit
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1619,9 +1417,7 @@ Partial Public Class frmMain
             If Match <> 4 Then
                 ConfigOut(1) = ";The next line sets the input control so that it will not go into sleep mode." & vbCrLf
                 ConfigOut(2) = ":0101000000"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -1629,9 +1425,7 @@ Partial Public Class frmMain
             Else
                 ConfigOut(1) = ";The next line sets the input control so that it will sleep after 5 minutes." & vbCrLf
                 ConfigOut(2) = ":0101000005"
-                sToDo = ConfigOut(2)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
@@ -1643,36 +1437,28 @@ Partial Public Class frmMain
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 2
                         ConfigOut(1) = ";Configure valve model as UICS2 CAF Controller." & vbCrLf
                         ConfigOut(2) = ":0100AC0002"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 3
                         ConfigOut(1) = ";Valve E3F, E4F, E10F, or E11F - Auto Close/ Auto Open." & vbCrLf
                         ConfigOut(2) = ":0100AC0003"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
                     Case 4
                         ConfigOut(1) = ";Configure valve model as E10F or E11F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
-                        sToDo = ConfigOut(2)
-                        sTemp = fGetCRC(sToDo)
-                        ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                        ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                         For iLoop = 1 To 2
                             Print(1, ConfigOut(iLoop))
                         Next iLoop
@@ -1693,9 +1479,7 @@ Partial Public Class frmMain
             Channel = fReturnByteString(Val(tbValveID.Text.ToString))
             Channel = Mid(Channel, 1, 2)
             ConfigOut(2) = ":0100A200" & Channel
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
@@ -1706,18 +1490,14 @@ Partial Public Class frmMain
                 If chkValveClose.Checked = True Then
                     ConfigOut(1) = ";Configure valve to close on stow setting on." & vbCrLf
                     ConfigOut(2) = ":0100AB0001"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
                 Else
                     ConfigOut(1) = ";Configure valve to close on stow setting off." & vbCrLf
                     ConfigOut(2) = ":0100AB0000"
-                    sToDo = ConfigOut(2)
-                    sTemp = fGetCRC(sToDo)
-                    ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+                    ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
                     Next iLoop
@@ -1742,25 +1522,17 @@ Partial Public Class frmMain
                 End If
                 ConfigOut(2) = ";For a gateway 0x01 or 0x00 for not gateway to address 0xA7." & vbCrLf
                 ConfigOut(3) = ":0100A7000" & Trim(Str(bGateway))
-                sToDo = ConfigOut(3)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(3) = ConfigOut(3) & sTemp & vbCrLf
+                ConfigOut(3) = ConfigOut(3) & fGetCRC(ConfigOut(3)) & vbCrLf
                 ConfigOut(4) = ";Write the selected channel to address 0xA8." & vbCrLf
                 ConfigOut(5) = ":0100A800" & ldChanID
-                sToDo = ConfigOut(5)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(5) = ConfigOut(5) & sTemp & vbCrLf
+                ConfigOut(5) = ConfigOut(5) & fGetCRC(ConfigOut(5)) & vbCrLf
                 ConfigOut(6) = ";Write the selected system id to address 0xA9." & vbCrLf
                 ConfigOut(7) = ":0100A900" & ldSysID
-                sToDo = ConfigOut(7)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(7) = ConfigOut(7) & sTemp & vbCrLf
+                ConfigOut(7) = ConfigOut(7) & fGetCRC(ConfigOut(7)) & vbCrLf
                 ConfigOut(8) = ";For a RF server 0x01 or 0x02 for client to address 0xAA." & vbCrLf
                 bGateway = 2
                 ConfigOut(9) = ":0100AA000" & Trim$(Str(bGateway))
-                sToDo = ConfigOut(9)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(9) = ConfigOut(9) & sTemp & vbCrLf
+                ConfigOut(9) = ConfigOut(9) & fGetCRC(ConfigOut(9)) & vbCrLf
                 ConfigOut(10) = ";End command" & vbCrLf
                 ConfigOut(11) = ":00000001FF" & vbCrLf
                 For iLoop = 1 To 11
@@ -1790,13 +1562,9 @@ Partial Public Class frmMain
             ' The same four bytes go to both 0x03A4 and 0x0FA4. The second byte is 05 for the
             ' position display, 01 for the primary and 02 for the secondaries.
             ConfigOut(2) = ":0403A4000005020" & Hex(Trim$(Str(Val(tbGN.Text.ToString) - 1)))
-            sToDo = ConfigOut(2)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(2) = ConfigOut(2) & sTemp & vbCrLf
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             ConfigOut(3) = ":040FA4000005020" & Hex(Trim$(Str(Val(tbGN.Text.ToString) - 1)))
-            sToDo = ConfigOut(3)
-            sTemp = fGetCRC(sToDo)
-            ConfigOut(3) = ConfigOut(3) & sTemp & vbCrLf
+            ConfigOut(3) = ConfigOut(3) & fGetCRC(ConfigOut(3)) & vbCrLf
             ' Both branches build a 32-byte list across two 16-byte records at 0x0F80 and 0x0F90,
             ' starting with the display's source address. When that address is C1 the list runs
             ' C1..DF and the last byte is padded with FF. Any other address is placed first,
@@ -1804,25 +1572,17 @@ Partial Public Class frmMain
             If tbPosDSourceAddress.Text.ToString.Trim = "C1" Then
                 ConfigOut(4) = ";The next line configures the position display source address." & vbCrLf
                 ConfigOut(5) = ":100F8000C1C2C3C4C5C6C7C8C9CACBCCCDCECFD0"
-                sToDo = ConfigOut(5)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(5) = ConfigOut(5) & sTemp & vbCrLf
+                ConfigOut(5) = ConfigOut(5) & fGetCRC(ConfigOut(5)) & vbCrLf
                 ConfigOut(6) = ":100F9000D1D2D3D4D5D6D7D8D9DADBDCDDDEDFFF"
-                sToDo = ConfigOut(6)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(6) = ConfigOut(6) & sTemp & vbCrLf
+                ConfigOut(6) = ConfigOut(6) & fGetCRC(ConfigOut(6)) & vbCrLf
             Else
                 ConfigOut(4) = ";The next line configures the position display source address." & vbCrLf
                 ' The entered text is used as is and must be exactly two hex characters, or the
                 ' record no longer holds the 16 bytes its count declares.
                 ConfigOut(5) = ":100F8000" & tbPosDSourceAddress.Text.ToString.Trim & "C1C2C3C4C5C6C7C8C9CACBCCCDCECF"
-                sToDo = ConfigOut(5)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(5) = ConfigOut(5) & sTemp & vbCrLf
+                ConfigOut(5) = ConfigOut(5) & fGetCRC(ConfigOut(5)) & vbCrLf
                 ConfigOut(6) = ":100F9000D0D1D2D3D4D5D6D7D8D9DADBDCDDDEDF"
-                sToDo = ConfigOut(6)
-                sTemp = fGetCRC(sToDo)
-                ConfigOut(6) = ConfigOut(6) & sTemp & vbCrLf
+                ConfigOut(6) = ConfigOut(6) & fGetCRC(ConfigOut(6)) & vbCrLf
             End If
             ConfigOut(7) = ":00000001FF" & vbCrLf
             For iLoop = 0 To 7

@@ -29,7 +29,6 @@ Partial Public Class frmMain
 #Region "Constants used to control the UI"
 
     Dim ipanel As Integer
-    Dim sTemp As String
     
 
 #End Region
