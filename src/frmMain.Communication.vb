@@ -93,9 +93,9 @@ Partial Public Class frmMain
         ' Gives one line: a "%" followed by a four-digit year, then two-digit month, day, hour,
         ' minute and second, ending with CRLF.
         sTimeString = "%" & Format(Today.Year, "0000") & "/" & Format(Today.Month, "00") & "/" & _
-        Format(Today.Day, "00") & " " & Format(CInt(Val(Now.Hour.ToString)), "00") & ":" & _
-        Format(CInt(Val(Now.Minute.ToString)), "00") & ":" & _
-        Format(CInt(Val(Now.Second.ToString)), "00") & vbCrLf
+        Format(Today.Day, "00") & " " & Format(Now.Hour, "00") & ":" & _
+        Format(Now.Minute, "00") & ":" & _
+        Format(Now.Second, "00") & vbCrLf
 
         Return sTimeString
     End Function

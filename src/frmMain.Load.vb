@@ -18,14 +18,14 @@ Partial Public Class frmMain
 
 #Region "Form  Variables"
 
-    Private ValvePrioritySelIndex As Object = {0, 1, 2, 4, 5}
+    Private ValvePrioritySelIndex As Integer() = {0, 1, 2, 4, 5}
 
-    Private ValvePriorityNames As Object = {"cmbPIValvePriority", "cmbSI1ValvePriority", "cmbSI2ValvePriority", "cmbSI3ValvePriority", "cmbSI4ValvePriority"}
+    Private ValvePriorityNames As String() = {"cmbPIValvePriority", "cmbSI1ValvePriority", "cmbSI2ValvePriority", "cmbSI3ValvePriority", "cmbSI4ValvePriority"}
     ''' <summary>
     ''' Boolean(4) sets the upper bound, so this holds five flags, one per entry in
     ''' ValvePriorityNames, all starting False.
     ''' </summary>
-    Private ValvePriorityComboEnabled As Object = New Boolean(4) {}
+    Private ValvePriorityComboEnabled As Boolean() = New Boolean(4) {}
 
 
 #End Region

@@ -128,7 +128,7 @@ Partial Public Class frmMain
         Next
         ' Clearing the priority combos recorded -1 for every slot; the slots start from their
         ' defaults again, as RefreshValvePriorities expects.
-        ValvePrioritySelIndex = New Object() {0, 1, 2, 4, 5}
+        ValvePrioritySelIndex = New Integer() {0, 1, 2, 4, 5}
         ' The first monitor type is chosen again from none, so its defaults are applied again.
         If cmbPIType.Items.Count > 0 Then cmbPIType.SelectedIndex = 0
         If cmbMonType.Items.Count > 0 Then cmbMonType.SelectedIndex = 0

@@ -97,7 +97,7 @@ Partial Public Class frmMain
     Private Function fGetCRC(ByVal sStringIn As String) As String
         Dim sHexValue As String = ""
         Dim iSum As Integer = 0
-        Dim iLoopInt As Object = 0
+        Dim iLoopInt As Integer = 0
         Dim iLength As Integer = 0
         Dim sFinalCRC As String
 

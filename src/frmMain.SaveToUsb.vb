@@ -22,8 +22,8 @@ Partial Public Class frmMain
         Dim Match As Integer
         Dim ValveModelLengthSwitch As Integer
 
-        Dim ldSysID As String = CStr(0)
-        Dim ldChanID As String = CStr(0)
+        Dim ldSysID As String = "0"
+        Dim ldChanID As String = "0"
 
         ' Stops before any file is touched when no device is selected for output.
         If chkMonOut.Checked = False And chkPIOut.Checked = False And chkPDOut.Checked = False Then
@@ -45,7 +45,7 @@ Partial Public Class frmMain
         Dim Channel As String = "FF"
         Dim sCID As Integer = 0
         Dim lSn As Integer = 0
-        Dim bValveChosen As Object = False
+        Dim bValveChosen As Boolean = False
 
         ' Any match above zero counts as a chosen valve. That single flag gates every valve record
         ' for the monitor and all input controls.
@@ -607,10 +607,9 @@ Partial Public Class frmMain
 
 
 
-            ' SelectedIndex.ToString is compared with a number, so the text is converted back and
-            ' the compare is numeric. Comm indexes 2 and 3 get only the end record. Every other
-            ' index, including -1, gets the full radio block.
-            If cmbPIComm.SelectedIndex.ToString <> 2 And cmbPIComm.SelectedIndex.ToString <> 3 Then 'Exception on ending command.
+            ' Comm indexes 2 and 3 get only the end record. Every other index, including -1, gets
+            ' the full radio block.
+            If cmbPIComm.SelectedIndex <> 2 And cmbPIComm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ReDim ConfigOut(14)
                 Channel = ""
                 bGateway = &HFF
@@ -619,7 +618,7 @@ Partial Public Class frmMain
                 ConfigOut(1) = ";PRIMARY INPUT CONTROL RADIO CONFIGURATION" & vbCrLf
 
                 ' For gateway 00 or 01 for rf server set address A7.
-                If Val(cmbPIComm.SelectedIndex.ToString) < 2 Then
+                If cmbPIComm.SelectedIndex < 2 Then
                     ' Only indexes -1, 0, 1 and 4 or above reach this line. Indexes below 2 make
                     ' the unit a gateway (01) and 4 or above makes it not a gateway (00).
                     bGateway = 1
@@ -844,7 +843,7 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             'NOW DO GLOBAL FOR SECONDARY.
-            If cmbSI1Comm.SelectedIndex.ToString <> 2 And cmbSI1Comm.SelectedIndex.ToString <> 3 Then 'Exception on ending command.
+            If cmbSI1Comm.SelectedIndex <> 2 And cmbSI1Comm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ' The same comm-index exception applies as for the primary: indexes 2 and 3 get
                 ' only the end record.
                 ReDim ConfigOut(14)
@@ -855,7 +854,7 @@ Partial Public Class frmMain
                 ConfigOut(1) = ";SECONDARY INPUT CONTROL RADIO CONFIGURATION" & vbCrLf
 
                 ' For gateway 00 or 01 for rf server set address A7.
-                If Val(cmbSI1Comm.SelectedIndex.ToString) < 2 Then
+                If cmbSI1Comm.SelectedIndex < 2 Then
                     bGateway = 1
                 Else
                     bGateway = 0
@@ -1064,7 +1063,7 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             'NOW DO GLOBAL FOR SECONDARY.
-            If cmbSI2Comm.SelectedIndex.ToString <> 2 And cmbSI2Comm.SelectedIndex.ToString <> 3 Then 'Exception on ending command.
+            If cmbSI2Comm.SelectedIndex <> 2 And cmbSI2Comm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ReDim ConfigOut(14)
                 Channel = ""
                 bGateway = &HFF
@@ -1073,7 +1072,7 @@ Partial Public Class frmMain
                 ConfigOut(1) = ";SECONDARY INPUT CONTROL RADIO CONFIGURATION" & vbCrLf
 
                 ' For gateway 00 or 01 for rf server set address A7.
-                If Val(cmbSI2Comm.SelectedIndex.ToString) < 2 Then
+                If cmbSI2Comm.SelectedIndex < 2 Then
                     bGateway = 1
                 Else
                     bGateway = 0
@@ -1284,7 +1283,7 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             'NOW DO GLOBAL FOR SECONDARY.
-            If cmbSI3Comm.SelectedIndex.ToString <> 2 And cmbSI3Comm.SelectedIndex.ToString <> 3 Then 'Exception on ending command.
+            If cmbSI3Comm.SelectedIndex <> 2 And cmbSI3Comm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ReDim ConfigOut(14)
                 Channel = ""
                 bGateway = &HFF
@@ -1293,7 +1292,7 @@ Partial Public Class frmMain
                 ConfigOut(1) = ";SECONDARY INPUT CONTROL RADIO CONFIGURATION" & vbCrLf
 
                 ' For gateway 00 or 01 for rf server set address A7.
-                If Val(cmbSI3Comm.SelectedIndex.ToString) < 2 Then
+                If cmbSI3Comm.SelectedIndex < 2 Then
                     bGateway = 1
                 Else
                     bGateway = 0
@@ -1506,7 +1505,7 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             'NOW DO GLOBAL FOR SECONDARY.
-            If cmbSI4Comm.SelectedIndex.ToString <> 2 And cmbSI4Comm.SelectedIndex.ToString <> 3 Then 'Exception on ending command.
+            If cmbSI4Comm.SelectedIndex <> 2 And cmbSI4Comm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ReDim ConfigOut(14)
                 Channel = ""
                 bGateway = &HFF
@@ -1515,7 +1514,7 @@ Partial Public Class frmMain
                 ConfigOut(1) = ";SECONDARY INPUT CONTROL RADIO CONFIGURATION" & vbCrLf
 
                 ' For gateway 00 or 01 for rf server set address A7.
-                If Val(cmbSI4Comm.SelectedIndex.ToString) < 2 Then
+                If cmbSI4Comm.SelectedIndex < 2 Then
                     bGateway = 1
                 Else
                     bGateway = 0

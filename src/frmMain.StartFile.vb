@@ -422,7 +422,7 @@ Partial Public Class frmMain
                         'When you find the one that matches the selected index of the control
                         If iSelectedIndex = iInstance Then 'When both match conditions
                             'Return the choice number given for that item in the configuration file.
-                            fComboSelection = iChoiceNumber(CInt(iLoop1))
+                            fComboSelection = iChoiceNumber(iLoop1)
                         End If
                     End If
                 Next

@@ -207,7 +207,7 @@ Partial Public Class frmPackage
             ' This caps the form so its bottom sits 15 pixels above the working area height. For
             ' example, a working height of 1040 and a Top of 100 give 1040 − (100 + 15) = 925, so
             ' Bottom becomes 1025.
-            Me.Height = Screen.PrimaryScreen.WorkingArea.Height.ToString() - (Me.Top + 15)
+            Me.Height = Screen.PrimaryScreen.WorkingArea.Height - (Me.Top + 15)
         End If
 
         'set Termination for this device
@@ -363,7 +363,7 @@ Partial Public Class frmPackage
         ' set after the Sidewinder layout instead of adding to it.
         Me.Height = giScreenheight + pnlSerNum.Height + 25
         If Me.Bottom > Screen.PrimaryScreen.WorkingArea.Height Then
-            Me.Height = Screen.PrimaryScreen.WorkingArea.Height.ToString() - (Me.Top + 15)
+            Me.Height = Screen.PrimaryScreen.WorkingArea.Height - (Me.Top + 15)
         End If
 
         SetPackageTermination()
@@ -535,7 +535,7 @@ Partial Public Class frmPackage
         If Me.Bottom > Screen.PrimaryScreen.WorkingArea.Height Then
             ' This is the same cap as in the Ralneren handler: the form's bottom ends 15 pixels
             ' above the working area height.
-            Me.Height = Screen.PrimaryScreen.WorkingArea.Height.ToString() - (Me.Top + 15)
+            Me.Height = Screen.PrimaryScreen.WorkingArea.Height - (Me.Top + 15)
         End If
         SetPackageTermination()
 

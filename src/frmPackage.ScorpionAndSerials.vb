@@ -293,7 +293,7 @@ Partial Public Class frmPackage
         ' If the grown form would extend past the bottom of the primary screen's working area, its
         ' height is cut to end 15 px above that edge.
         If Me.Bottom > Screen.PrimaryScreen.WorkingArea.Height Then
-            Me.Height = Screen.PrimaryScreen.WorkingArea.Height.ToString - (Me.Top + 15)
+            Me.Height = Screen.PrimaryScreen.WorkingArea.Height - (Me.Top + 15)
         End If
         ' This runs after the layout and field visibility are final, because legalChkBoxes counts
         ' only boxes in visible groups.
@@ -439,7 +439,7 @@ Partial Public Class frmPackage
         If bAvoidMultipleTrueEvents = True Then Exit Sub
         bAvoidMultipleTrueEvents = True
         chk = CType(sender, CheckBox)
-        If CInt(legalChkBoxes()) > 2 Then
+        If legalChkBoxes() > 2 Then
             ' Only a check can push the count above two, so flipping the box back always returns
             ' the count to exactly two. The reverted state is the unchecked one.
             chk.Checked = Not chk.Checked
@@ -454,10 +454,9 @@ Partial Public Class frmPackage
     End Sub
     ''' <summary>
     ''' Counts checked termination boxes only in groups that are visible. Boxes left checked inside
-    ''' a hidden group are ignored. The function has no declared return type, so the caller converts
-    ''' the result with CInt.
+    ''' a hidden group are ignored.
     ''' </summary>
-    Private Function legalChkBoxes()
+    Private Function legalChkBoxes() As Integer
         Dim iCount As Integer = 0
         If gbSidewinder.Visible = True Then
             If cbSidewinderT.Checked = True Then iCount = iCount + 1

@@ -368,7 +368,7 @@ Partial Public Class frmPackage
         ' a working height of 1040 and Top at 100, the height becomes 925 and the bottom lands at
         ' 1025, 15 pixels short of the edge.
         If Me.Bottom > Screen.PrimaryScreen.WorkingArea.Height Then
-            Me.Height = Screen.PrimaryScreen.WorkingArea.Height.ToString - (Me.Top + 15)
+            Me.Height = Screen.PrimaryScreen.WorkingArea.Height - (Me.Top + 15)
         End If
         ' Termination settings are applied last, after the visible fields for this package have
         ' been chosen.
@@ -447,7 +447,7 @@ Partial Public Class frmPackage
         Dim iCRC As Integer = 0
         Dim sByteString As String = ""
         Dim sTotal As Integer = 0
-        Dim i As Object = 0
+        Dim i As Integer = 0
         Dim iByteLen As Integer = 0
 
         iCRC = 0
@@ -496,7 +496,7 @@ Partial Public Class frmPackage
         Dim iCRC As Integer = 0
         Dim sByteString As String = ""
         Dim sTotal As Integer = 0
-        Dim i As Object = 0
+        Dim i As Integer = 0
         Dim iByteLen As Integer = 0
 
         iCRC = 0

@@ -240,7 +240,7 @@ Partial Public Class frmPackage
         ' limit. With a working area of 1040 and Top = 100, Height becomes 925 and the bottom
         ' lands at 1025.
         If Me.Bottom > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height Then
-            Me.Height = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height.ToString - (Me.Top + 15)   'Adjust Package screen size to fit on screen.
+            Me.Height = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - (Me.Top + 15)   'Adjust Package screen size to fit on screen.
         End If
         ' Runs last, because the termination visibility below depends on which text boxes the
         ' branches above have shown.
