@@ -564,7 +564,6 @@ Partial Public Class frmMain
         If InStr(",A0,A1,A2,A3,A4,A5,A6,A7,A8,A9,AA,AB,AC,AD,AE,AF,B0,B1,B2,B3,B4,B5,B6,B7,B8,B9,BA,BB,BC,BD,BE,BF,", "," & tbtemp.Text.ToString & ",") < 1 Or tbtemp.Text.ToString = "" Or tbtemp.Text.ToString.Length <> 2 Then
             MsgBox("The source address value must be between A0 and BF")
         End If
-        tbtemp = Nothing
         f = False
     End Sub
 

@@ -494,7 +494,6 @@ Partial Public Class frmMain
                    tb.Text.ToString.Length <> 2 Then
                 MsgBox("The source address value must be between C0 and DF")
             End If
-            tb = Nothing
 
             g = False
         End If
@@ -532,7 +531,6 @@ Partial Public Class frmMain
                 MsgBox(Prompt:="The source address of the monitor does not typically need to be changed to a value different from 80.  This should be changed to another value if there is a non-Melsarel Brass input control requiring it or if there are multiple monitors on the CAN bus.", _
                 Buttons:=vbExclamation)
             End If
-            tb = Nothing
 
 
             h = False

@@ -321,16 +321,14 @@ Partial Public Class frmMain
                     Print(1, ConfigOut(iLoop))
                 Next iLoop
             End If
-            If True Then
-                ' This block always runs. The source address text is used as is and must be
-                ' exactly two hex characters to match the one-byte count.
-                ConfigOut(10) = ";The next line configures the monitor source address to " & tbMonitorSourceAddress.Text.ToString.Trim & "." & vbCrLf
-                ConfigOut(11) = ":010F8000" & tbMonitorSourceAddress.Text.ToString.Trim
-                ConfigOut(11) = ConfigOut(11) & fGetCRC(ConfigOut(11)) & vbCrLf
-                For iLoop = 10 To 11
-                    Print(1, ConfigOut(iLoop))
-                Next iLoop
-            End If
+            ' The source address text is used as is and must be exactly two hex characters to
+            ' match the one-byte count.
+            ConfigOut(10) = ";The next line configures the monitor source address to " & tbMonitorSourceAddress.Text.ToString.Trim & "." & vbCrLf
+            ConfigOut(11) = ":010F8000" & tbMonitorSourceAddress.Text.ToString.Trim
+            ConfigOut(11) = ConfigOut(11) & fGetCRC(ConfigOut(11)) & vbCrLf
+            For iLoop = 10 To 11
+                Print(1, ConfigOut(iLoop))
+            Next iLoop
 
             ' Determine if RBA need to be used -------------------------------------
             ConfigOut(10) = ";The next line enables to receive supervisor messages or not " & vbCrLf
@@ -392,15 +390,13 @@ Partial Public Class frmMain
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
-            If True Then
-                ConfigOut(1) = ";The next line configures the input control source address to " & tbPISourceAddress.Text.ToString.Trim & "." & vbCrLf
-                ' Same two-hex-character rule as the monitor source address.
-                ConfigOut(2) = ":010F8000" & tbPISourceAddress.Text.ToString.Trim
-                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
-                For iLoop = 1 To 2
-                    Print(1, ConfigOut(iLoop))
-                Next iLoop
-            End If
+            ConfigOut(1) = ";The next line configures the input control source address to " & tbPISourceAddress.Text.ToString.Trim & "." & vbCrLf
+            ' Same two-hex-character rule as the monitor source address.
+            ConfigOut(2) = ":010F8000" & tbPISourceAddress.Text.ToString.Trim
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
+            For iLoop = 1 To 2
+                Print(1, ConfigOut(iLoop))
+            Next iLoop
 
             Match = fComboSelection(cmbPIType.Name.ToString, cmbPIType.SelectedIndex)
             ConfigOut(1) = ";The next line configures the input control firmware for "
@@ -688,14 +684,12 @@ Partial Public Class frmMain
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
-            If True Then
-                ConfigOut(1) = ";The next line configures the input control source address to " & tbSI1SourceAddress.Text.ToString.Trim & "." & vbCrLf
-                ConfigOut(2) = ":010F8000" & tbSI1SourceAddress.Text.ToString.Trim
-                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
-                For iLoop = 1 To 2
-                    Print(1, ConfigOut(iLoop))
-                Next iLoop
-            End If
+            ConfigOut(1) = ";The next line configures the input control source address to " & tbSI1SourceAddress.Text.ToString.Trim & "." & vbCrLf
+            ConfigOut(2) = ":010F8000" & tbSI1SourceAddress.Text.ToString.Trim
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
+            For iLoop = 1 To 2
+                Print(1, ConfigOut(iLoop))
+            Next iLoop
 
             Match = fComboSelection(cmbSI1Type.Name.ToString, cmbSI1Type.SelectedIndex)
             ConfigOut(1) = ";The next line configures the input control firmware for "
@@ -911,14 +905,12 @@ Partial Public Class frmMain
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
-            If True Then
-                ConfigOut(1) = ";The next line configures the input control source address to " & tbSI2SourceAddress.Text.ToString.Trim & "." & vbCrLf
-                ConfigOut(2) = ":010F8000" & tbSI2SourceAddress.Text.ToString.Trim
-                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
-                For iLoop = 1 To 2
-                    Print(1, ConfigOut(iLoop))
-                Next iLoop
-            End If
+            ConfigOut(1) = ";The next line configures the input control source address to " & tbSI2SourceAddress.Text.ToString.Trim & "." & vbCrLf
+            ConfigOut(2) = ":010F8000" & tbSI2SourceAddress.Text.ToString.Trim
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
+            For iLoop = 1 To 2
+                Print(1, ConfigOut(iLoop))
+            Next iLoop
 
             Match = fComboSelection(cmbSI2Type.Name.ToString, cmbSI2Type.SelectedIndex)
             ConfigOut(1) = ";The next line configures the input control firmware for "
@@ -1130,14 +1122,12 @@ Partial Public Class frmMain
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
-            If True Then
-                ConfigOut(1) = ";The next line configures the input control source address to " & tbSI3SourceAddress.Text.ToString.Trim & "." & vbCrLf
-                ConfigOut(2) = ":010F8000" & tbSI3SourceAddress.Text.ToString.Trim
-                ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
-                For iLoop = 1 To 2
-                    Print(1, ConfigOut(iLoop))
-                Next iLoop
-            End If
+            ConfigOut(1) = ";The next line configures the input control source address to " & tbSI3SourceAddress.Text.ToString.Trim & "." & vbCrLf
+            ConfigOut(2) = ":010F8000" & tbSI3SourceAddress.Text.ToString.Trim
+            ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
+            For iLoop = 1 To 2
+                Print(1, ConfigOut(iLoop))
+            Next iLoop
 
             Match = fComboSelection(cmbSI3Type.Name.ToString, cmbSI3Type.SelectedIndex)
             ConfigOut(1) = ";The next line configures the input control firmware for "

@@ -90,9 +90,7 @@ Partial Public Class frmMain
                 iVar2 = iVar1
 
                 If iVar2 <> 0 Then
-                    Dim iTemp As Integer
-                    iTemp = iVar2
-                    For iVar1 = 1 To iTemp
+                    For iVar1 = 1 To iVar2
                         If sFormName(iVar1) = "frmMain" And sControlType(iVar1) <> "" And sControlName(iVar1) <> "" And sControlValue(iVar1) <> "" And sControlProperty(iVar1) <> "" Then
 
                             If sControlProperty(iVar1).ToString = "Visible" Then
@@ -400,12 +398,10 @@ Partial Public Class frmMain
     Function fComboSelection(ByVal sComboBoxName As String, ByVal iSelectedIndex As Integer) As Integer
         'Compare the items in sControlName with sComboBoxName.
         Dim iLoop1 As Integer
-        Dim iLoop2 As Integer
         Dim iInstance As Integer
 
         If bInFormLoad = False Then
 
-            iLoop2 = 0
             iInstance = -1
 
             If iSelectedIndex = -1 Then

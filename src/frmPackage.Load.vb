@@ -37,8 +37,6 @@ Partial Public Class frmPackage
         tbPathForSave.SelectedIndex = tbPathForSave.Items.Count - 1
       End If
     End If
-    Dim iBottom As Integer
-    iBottom = btnClearSelections.Bottom
 
     ' Form height is the sum of the picture, two combo boxes and the clear button, plus a
     ' 200-pixel margin. For example, 400 + 21 + 21 + 23 + 200 gives 665. The result is stored in

@@ -382,7 +382,7 @@ Partial Public Class frmPackage
         ' This handler is bound only to cmbCobra, so cmbSelect is that box. The implicit cast from
         ' Object relies on that.
         Dim cmbSelect As ComboBox = sender          'get the combo box information out of this object called sender
-        If (cmbSelect.SelectedIndex <> -1) And (cmbSelect.SelectedIndex <> -1) Then
+        If cmbSelect.SelectedIndex <> -1 Then
             ' Clearing cmbRalneren raises its handler with index -1. That handler skips its own
             ' reset and hides gbSidewinder and gbScorpion. The clear happens only while cmbCobra
             ' has a selection, so when the Ralneren handler clears cmbCobra it does not loop back
