@@ -22,16 +22,16 @@ Partial Public Class frmMain
         ' The Select works on the value mapped by fComboSelection, not on the raw SelectedIndex.
         ' If that value matches no Case, sMonitorTypeOut keeps the previous model's code, and that
         ' model's defaults are applied again.
-        Dim x As Integer = fComboSelection(cmbMonType.Name.ToString, cmbMonType.SelectedIndex)
-        Select Case x
+        Dim iMonitorChoice As Integer = fComboSelection(cmbMonType.Name.ToString, cmbMonType.SelectedIndex)
+        Select Case iMonitorChoice
             Case 0
                 ' String.Contains is case-sensitive, so only text with exactly "Hero Pipe" in it
                 ' is treated as the Hero Pipe model here.
                 If cmbMonType.Text.ToString.Contains("Hero Pipe") Then
                     sMonitorTypeOut = HERO_PIPE_SIDEWINDER
-                    ' x is forced to 10, so this item gets the same secure-setup treatment as a
-                    ' direct Case 10 selection.
-                    x = 10
+                    ' iMonitorChoice is forced to 10, so this item gets the same secure-setup
+                    ' treatment as a direct Case 10 selection.
+                    iMonitorChoice = 10
                 Else
                     sMonitorTypeOut = SIDEWINDER_EXM
                 End If
@@ -126,7 +126,7 @@ Partial Public Class frmMain
 
         ' Secure setup is checked for the Hero Pipe model only. Every other selection unchecks it,
         ' which overwrites any change the operator made by hand.
-        If x = 10 Then
+        If iMonitorChoice = 10 Then
             chkSecureSetup.Checked = True
         Else
             chkSecureSetup.Checked = False
@@ -548,9 +548,9 @@ Partial Public Class frmMain
         ' This Static flag is shared by all five text boxes, because one handler serves them all.
         ' While it is set, any LostFocus that arrives before the message box is dismissed is
         ' ignored, so the check cannot run a second time on top of itself.
-        Static f As Boolean
-        If f Then Exit Sub
-        f = True
+        Static bChecking As Boolean
+        If bChecking Then Exit Sub
+        bChecking = True
         Dim tbtemp As TextBox = DirectCast(sender, TextBox)
         ' The text is upper-cased first, so "a5" is accepted and stored as "A5". The list below
         ' holds only upper-case entries.
@@ -564,7 +564,7 @@ Partial Public Class frmMain
         If InStr(",A0,A1,A2,A3,A4,A5,A6,A7,A8,A9,AA,AB,AC,AD,AE,AF,B0,B1,B2,B3,B4,B5,B6,B7,B8,B9,BA,BB,BC,BD,BE,BF,", "," & tbtemp.Text.ToString & ",") < 1 Or tbtemp.Text.ToString = "" Or tbtemp.Text.ToString.Length <> 2 Then
             MsgBox("The source address value must be between A0 and BF")
         End If
-        f = False
+        bChecking = False
     End Sub
 
 #Region "Help About Form"

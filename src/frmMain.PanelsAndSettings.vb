@@ -467,7 +467,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' Test for proper source address of the position descriptor output
     ''' </summary>
-    Private g As Boolean
+    Private bInPosDSourceCheck As Boolean
     ''' <summary>
     ''' Checks the typed text against the two-character hex values C0 to DF, which is 192 to 223
     ''' decimal.
@@ -479,8 +479,8 @@ Partial Public Class frmMain
 
         ' The flag stops a LostFocus raised while this handler is still running, such as around
         ' the message box, from validating a second time.
-        If g = False Then
-            g = True
+        If bInPosDSourceCheck = False Then
+            bInPosDSourceCheck = True
 
             tb = sender
             ' Upper-casing lets "c5" pass and stores it as "C5".
@@ -495,7 +495,7 @@ Partial Public Class frmMain
                 MsgBox("The source address value must be between C0 and DF")
             End If
 
-            g = False
+            bInPosDSourceCheck = False
         End If
     End Sub
 
@@ -506,7 +506,7 @@ Partial Public Class frmMain
     ''' <summary> 
     ''' Test for proper source address of the monitor
     ''' </summary> 
-    Private h As Boolean
+    Private bInMonSourceCheck As Boolean
     ''' <summary>
     ''' This is the same check as for the position descriptor, but for the range 80 to 9F, which is
     ''' 128 to 159 decimal.
@@ -516,8 +516,8 @@ Partial Public Class frmMain
 
         Dim tb As System.Windows.Forms.TextBox
 
-        If h = False Then
-            h = True
+        If bInMonSourceCheck = False Then
+            bInMonSourceCheck = True
 
             tb = sender
             tb.Text = UCase(tb.Text.ToString)
@@ -533,7 +533,7 @@ Partial Public Class frmMain
             End If
 
 
-            h = False
+            bInMonSourceCheck = False
         End If
 
     End Sub

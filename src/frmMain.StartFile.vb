@@ -31,8 +31,8 @@ Partial Public Class frmMain
 
         Dim sString As String = ""
         Dim sPreviousControlName As String = ""
-        Dim iVar1 As Integer = 0
-        Dim iVar2 As Integer = 0
+        Dim iLine As Integer = 0
+        Dim iLineCount As Integer = 0
         Dim start1 As Integer
         Dim start2 As Integer
         Dim start3 As Integer
@@ -60,57 +60,57 @@ Partial Public Class frmMain
 
                     If sString <> "" Then
                         If sString.ToString.Substring(0, 1) <> ";" Then 'If not a comment
-                            iVar1 = iVar1 + 1
-                            ReDim Preserve sFormName(0 To iVar1)
-                            ReDim Preserve sControlType(0 To iVar1)
-                            ReDim Preserve sControlName(0 To iVar1)
-                            ReDim Preserve sControlProperty(0 To iVar1)
-                            ReDim Preserve sControlValue(0 To iVar1)
-                            ReDim Preserve iChoiceNumber(0 To iVar1)
+                            iLine = iLine + 1
+                            ReDim Preserve sFormName(0 To iLine)
+                            ReDim Preserve sControlType(0 To iLine)
+                            ReDim Preserve sControlName(0 To iLine)
+                            ReDim Preserve sControlProperty(0 To iLine)
+                            ReDim Preserve sControlValue(0 To iLine)
+                            ReDim Preserve iChoiceNumber(0 To iLine)
                             start1 = InStr(1, sString, ",")
                             start2 = InStr(start1 + 1, sString, ",")
                             start3 = InStr(start2 + 1, sString, ",")
                             start4 = InStr(start3 + 1, sString, ",")
-                            sFormName(iVar1) = sString.ToString.Substring(0, start1 - 1)
-                            sControlType(iVar1) = sString.ToString.Substring(start1, (start2 - (start1 + 1)))
-                            sControlName(iVar1) = sString.ToString.Substring(start2, (start3 - (start2 + 1)))
-                            sControlProperty(iVar1) = sString.ToString.Substring(start3, (start4 - (start3 + 1)))
-                            If sControlProperty(iVar1) = "Items" Then
+                            sFormName(iLine) = sString.ToString.Substring(0, start1 - 1)
+                            sControlType(iLine) = sString.ToString.Substring(start1, (start2 - (start1 + 1)))
+                            sControlName(iLine) = sString.ToString.Substring(start2, (start3 - (start2 + 1)))
+                            sControlProperty(iLine) = sString.ToString.Substring(start3, (start4 - (start3 + 1)))
+                            If sControlProperty(iLine) = "Items" Then
                                 start5 = InStr(start4 + 1, sString, ",")
-                                sControlValue(iVar1) = sString.ToString.Substring(start4, (start5 - (start4 + 1)))
-                                iChoiceNumber(iVar1) = sString.ToString.Substring(start5, (Len(sString) - start5))
+                                sControlValue(iLine) = sString.ToString.Substring(start4, (start5 - (start4 + 1)))
+                                iChoiceNumber(iLine) = sString.ToString.Substring(start5, (Len(sString) - start5))
                             Else
-                                sControlValue(iVar1) = sString.ToString.Substring(start4, (Len(sString) - start4))
+                                sControlValue(iLine) = sString.ToString.Substring(start4, (Len(sString) - start4))
                             End If
                         End If 'if comment
                     End If 'if stringempty
                 Loop 'loop while not eof
                 FileClose()
 
-                iVar2 = iVar1
+                iLineCount = iLine
 
-                If iVar2 <> 0 Then
-                    For iVar1 = 1 To iVar2
-                        If sFormName(iVar1) = "frmMain" And sControlType(iVar1) <> "" And sControlName(iVar1) <> "" And sControlValue(iVar1) <> "" And sControlProperty(iVar1) <> "" Then
+                If iLineCount <> 0 Then
+                    For iLine = 1 To iLineCount
+                        If sFormName(iLine) = "frmMain" And sControlType(iLine) <> "" And sControlName(iLine) <> "" And sControlValue(iLine) <> "" And sControlProperty(iLine) <> "" Then
 
-                            If sControlProperty(iVar1).ToString = "Visible" Then
-                                If sControlName(iVar1) = "btnDecode" Then
-                                    btnDecode.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                            If sControlProperty(iLine).ToString = "Visible" Then
+                                If sControlName(iLine) = "btnDecode" Then
+                                    btnDecode.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                If sControlName(iVar1) = "btnEncode" Then
-                                    btnEncode.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                If sControlName(iLine) = "btnEncode" Then
+                                    btnEncode.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                If sControlName(iVar1) = "tsSave" Then
-                                    tsSave.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                If sControlName(iLine) = "tsSave" Then
+                                    tsSave.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                If sControlName(iVar1) = "tsOpen" Then
-                                    tsOpen.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                If sControlName(iLine) = "tsOpen" Then
+                                    tsOpen.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                Dim cCont As Control = Controls(sControlName(iVar1))
+                                Dim cCont As Control = Controls(sControlName(iLine))
                                 If Not IsNothing(cCont) Then
-                                    cCont.Visible = IIf(sControlValue(iVar1) = "False", False, True)
-                                    If sControlName(iVar1) = "GroupBox1" Then
-                                        If sControlValue(iVar1) = "False" Then
+                                    cCont.Visible = IIf(sControlValue(iLine) = "False", False, True)
+                                    If sControlName(iLine) = "GroupBox1" Then
+                                        If sControlValue(iLine) = "False" Then
                                             gbByDevice.Left = PictureBox1.Left
                                             btnStartOver.Top = gbByDevice.Top + 14
                                             btnStartOver.Left = gbByDevice.Right
@@ -122,7 +122,7 @@ Partial Public Class frmMain
                                         End If
                                         gbByDevice.Top = PictureBox1.Bottom
                                         If bInFormLoad Then
-                                            If sControlValue(iVar1) = "False" Then
+                                            If sControlValue(iLine) = "False" Then
                                                 gbByDevice.Left = PictureBox1.Left
                                                 btnStartOver.Top = gbByDevice.Top + 14
                                                 btnStartOver.Left = gbByDevice.Right
@@ -138,130 +138,130 @@ Partial Public Class frmMain
                                         btnStartOver.BringToFront()
                                     End If
                                 End If
-                                cCont = Me.pnlMonConfig.Controls(sControlName(iVar1))
+                                cCont = Me.pnlMonConfig.Controls(sControlName(iLine))
                                 If Not IsNothing(cCont) Then
-                                    cCont.Visible = IIf(sControlValue(iVar1) = "False", False, True)
-                                    If sControlName(iVar1) = "tbMonitorSourceAddress" And sControlValue(iVar1) = "False" Then
+                                    cCont.Visible = IIf(sControlValue(iLine) = "False", False, True)
+                                    If sControlName(iLine) = "tbMonitorSourceAddress" And sControlValue(iLine) = "False" Then
                                         bNoMonSource = True 'There is no monitor id in the addressing table
                                     End If
                                 End If
-                                cCont = Me.pnlValve.Controls(sControlName(iVar1))
+                                cCont = Me.pnlValve.Controls(sControlName(iLine))
                                 If Not IsNothing(cCont) Then
-                                    cCont.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCont.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                cCont = Me.pnlPrimaryInput.Controls(sControlName(iVar1))
+                                cCont = Me.pnlPrimaryInput.Controls(sControlName(iLine))
                                 If Not IsNothing(cCont) Then
-                                    cCont.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCont.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                cCont = Me.pnlSavePopup.Controls(sControlName(iVar1))
+                                cCont = Me.pnlSavePopup.Controls(sControlName(iLine))
                                 If Not IsNothing(cCont) Then
-                                    cCont.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCont.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                            End If 'sControlProperty(iVar1).ToString = "Visible"
+                            End If 'sControlProperty(iLine).ToString = "Visible"
 
-                            If sControlProperty(iVar1).ToString = "Checked" Then
-                                Dim cCB As CheckBox = Controls(sControlName(iVar1))
+                            If sControlProperty(iLine).ToString = "Checked" Then
+                                Dim cCB As CheckBox = Controls(sControlName(iLine))
                                 If Not IsNothing(cCB) Then
-                                    cCB.Checked = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCB.Checked = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                cCB = Me.pnlMonConfig.Controls(sControlName(iVar1))
+                                cCB = Me.pnlMonConfig.Controls(sControlName(iLine))
                                 If Not IsNothing(cCB) Then
-                                    cCB.Checked = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCB.Checked = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                cCB = Me.pnlValve.Controls(sControlName(iVar1))
+                                cCB = Me.pnlValve.Controls(sControlName(iLine))
                                 If Not IsNothing(cCB) Then
-                                    cCB.Checked = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCB.Checked = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                cCB = Me.pnlPrimaryInput.Controls(sControlName(iVar1))
+                                cCB = Me.pnlPrimaryInput.Controls(sControlName(iLine))
                                 If Not IsNothing(cCB) Then
-                                    cCB.Checked = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCB.Checked = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                                cCB = Me.pnlSavePopup.Controls(sControlName(iVar1))
+                                cCB = Me.pnlSavePopup.Controls(sControlName(iLine))
                                 If Not IsNothing(cCB) Then
-                                    cCB.Checked = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCB.Checked = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                            End If 'If sControlProperty(iVar1).ToString = "Checked"
+                            End If 'If sControlProperty(iLine).ToString = "Checked"
 
-                            If sControlType(iVar1).ToString = "Button" Then
+                            If sControlType(iLine).ToString = "Button" Then
                                 Dim cButt As Button
-                                cButt = Me.gbByDevice.Controls(sControlName(iVar1))
+                                cButt = Me.gbByDevice.Controls(sControlName(iLine))
                                 If Not IsNothing(cButt) Then
-                                    cButt.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cButt.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                     If cButt.Name.ToString = "btnValveConfig" Then
                                         btnSave.Left = btnValveConfig.Left
                                         gbByDevice.Width = 260
                                     End If
                                 End If ' If Not IsNothing(Control)
                             End If ' if ctype Button
-                            If sControlType(iVar1) = "ComboBox" And sControlProperty(iVar1).ToString = "Items" Then
+                            If sControlType(iLine) = "ComboBox" And sControlProperty(iLine).ToString = "Items" Then
                                 Dim cCombo As ComboBox
-                                cCombo = Controls(sControlName(iVar1))
+                                cCombo = Controls(sControlName(iLine))
                                 If Not IsNothing(cCombo) Then
-                                    If sPreviousControlName <> sControlName(iVar1) Then
+                                    If sPreviousControlName <> sControlName(iLine) Then
                                         cCombo.Items.Clear()
                                     End If
-                                    cCombo.Items.Add(sControlValue(iVar1).ToString) 'Pull value and use it in each combo.
+                                    cCombo.Items.Add(sControlValue(iLine).ToString) 'Pull value and use it in each combo.
                                 End If ' If ctype combobox
-                                cCombo = Me.pnlMonConfig.Controls(sControlName(iVar1))
+                                cCombo = Me.pnlMonConfig.Controls(sControlName(iLine))
                                 If Not IsNothing(cCombo) Then
-                                    If sPreviousControlName <> sControlName(iVar1) Then
+                                    If sPreviousControlName <> sControlName(iLine) Then
                                         cCombo.Items.Clear()
                                     End If
-                                    cCombo.Items.Add(sControlValue(iVar1).ToString)
+                                    cCombo.Items.Add(sControlValue(iLine).ToString)
                                 End If ' if not isnothing *MON
-                                cCombo = Me.pnlValve.Controls(sControlName(iVar1))
+                                cCombo = Me.pnlValve.Controls(sControlName(iLine))
                                 If Not IsNothing(cCombo) Then
-                                    If sPreviousControlName <> sControlName(iVar1) Then
+                                    If sPreviousControlName <> sControlName(iLine) Then
                                         cCombo.Items.Clear()
                                     End If
-                                    cCombo.Items.Add(sControlValue(iVar1).ToString)
+                                    cCombo.Items.Add(sControlValue(iLine).ToString)
                                 End If ' if not isnothing * VALVE
-                                cCombo = Me.pnlPrimaryInput.Controls(sControlName(iVar1))
+                                cCombo = Me.pnlPrimaryInput.Controls(sControlName(iLine))
                                 If Not IsNothing(cCombo) Then
-                                    If sPreviousControlName <> sControlName(iVar1) Then
+                                    If sPreviousControlName <> sControlName(iLine) Then
                                         cCombo.Items.Clear()
                                     End If
-                                    cCombo.Items.Add(sControlValue(iVar1).ToString)
+                                    cCombo.Items.Add(sControlValue(iLine).ToString)
                                 End If
-                                cCombo = Me.pnlSavePopup.Controls(sControlName(iVar1))
+                                cCombo = Me.pnlSavePopup.Controls(sControlName(iLine))
                                 If Not IsNothing(cCombo) Then
-                                    If sPreviousControlName <> sControlName(iVar1) Then
+                                    If sPreviousControlName <> sControlName(iLine) Then
                                         cCombo.Items.Clear()
                                     End If
-                                    cCombo.Items.Add(sControlValue(iVar1).ToString)
+                                    cCombo.Items.Add(sControlValue(iLine).ToString)
                                 End If
-                                sPreviousControlName = sControlName(iVar1)
+                                sPreviousControlName = sControlName(iLine)
                             End If ' if control type = combobox
 
                         End If 'if form is main screen
 
                         'Start of package/valve selection section 
-                        If sFormName(iVar1) = "frmPackage" And sControlType(iVar1) <> "" And sControlName(iVar1) <> "" And sControlValue(iVar1) <> "" And sControlProperty(iVar1) <> "" Then
-                            If sControlProperty(iVar1).ToString = "Visible" Then
-                                Dim cCont As Control = frmPackage.Controls(sControlName(iVar1))
+                        If sFormName(iLine) = "frmPackage" And sControlType(iLine) <> "" And sControlName(iLine) <> "" And sControlValue(iLine) <> "" And sControlProperty(iLine) <> "" Then
+                            If sControlProperty(iLine).ToString = "Visible" Then
+                                Dim cCont As Control = frmPackage.Controls(sControlName(iLine))
                                 If Not IsNothing(cCont) Then
-                                    cCont.Visible = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCont.Visible = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                            ElseIf sControlProperty(iVar1).ToString = "Checked" Then
-                                Dim cCB As CheckBox = frmPackage.Controls(sControlName(iVar1))
+                            ElseIf sControlProperty(iLine).ToString = "Checked" Then
+                                Dim cCB As CheckBox = frmPackage.Controls(sControlName(iLine))
                                 If Not IsNothing(cCB) Then
-                                    cCB.Checked = IIf(sControlValue(iVar1) = "False", False, True)
+                                    cCB.Checked = IIf(sControlValue(iLine) = "False", False, True)
                                 End If
-                            ElseIf sControlType(iVar1) = "ComboBox" Then
+                            ElseIf sControlType(iLine) = "ComboBox" Then
                                 Dim cCombo As ComboBox
-                                cCombo = frmPackage.Controls(sControlName(iVar1))
+                                cCombo = frmPackage.Controls(sControlName(iLine))
                                 If Not IsNothing(cCombo) Then
-                                    If sPreviousControlName <> sControlName(iVar1) Then
+                                    If sPreviousControlName <> sControlName(iLine) Then
                                         cCombo.Items.Clear()
                                     End If
-                                    cCombo.Items.Add(sControlValue(iVar1).ToString)
+                                    cCombo.Items.Add(sControlValue(iLine).ToString)
                                 End If
-                                sPreviousControlName = sControlName(iVar1)
+                                sPreviousControlName = sControlName(iLine)
                             End If ' Combobox.
                         End If ' If frmpackage
                         'End of package/valve selection section 
                     Next
-                End If 'If iVar2..
+                End If 'If iLineCount..
 
                 'refresh primary input control
                 ipanel = 1
