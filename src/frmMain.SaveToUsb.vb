@@ -18,9 +18,9 @@ Partial Public Class frmMain
         Dim iLoop As Integer
         Dim iSelTemp As Integer
         Dim bGateway As Integer
-        Dim sToDo As String
+        Dim sDataByte As String
         Dim Match As Integer
-        Dim ValveModelLengthSwitch As Integer
+        Dim iInputValveModel As Integer
 
         Dim ldSysID As String = "0"
         Dim ldChanID As String = "0"
@@ -42,9 +42,9 @@ Partial Public Class frmMain
         ' opened, CInt on text that is not a number or is out of range, or a Substring past the
         ' end. The checks above this line run unprotected.
         On Error GoTo ErrHandler3
-        Dim Channel As String = "FF"
-        Dim sCID As Integer = 0
-        Dim lSn As Integer = 0
+        Dim sRecordData As String = "FF"
+        Dim iChanID As Integer = 0
+        Dim iSysID As Integer = 0
         Dim bValveChosen As Boolean = False
 
         ' Any match above zero counts as a chosen valve. That single flag gates every valve record
@@ -55,7 +55,7 @@ Partial Public Class frmMain
         End If
 
         'Check that needed information is completed.
-        Dim sConfigKit As String = "04"
+        Dim sValvePriority As String = "04"
         ' Val turns empty or non-numeric text into 0. The check fails when the monitor serial is 0
         ' while any RF-enabled input control has a non-zero serial, because that serial alone
         ' would drive their shared channel and system id. Only the primary's RF term also requires
@@ -65,21 +65,21 @@ Partial Public Class frmMain
             Exit Sub
         Else
             ' Both radio values come from the monitor serial alone, so every device in the file
-            ' shares one system id and one channel. lSn always lies in 2..255; serial 1000 gives
+            ' shares one system id and one channel. iSysID always lies in 2..255; serial 1000 gives
             ' 1000 Mod 254 = 238, plus 2 = 240.
-            lSn = (Val(tbCurrMonSN.Text) Mod 254) + 2
+            iSysID = (Val(tbCurrMonSN.Text) Mod 254) + 2
             If tbCE.Checked Then
                 ' CE channels run 1..42; serial 1000 gives 1000 Mod 42 = 34, plus 1 = 35.
-                sCID = (Val(tbCurrMonSN.Text) Mod 42) + 1
+                iChanID = (Val(tbCurrMonSN.Text) Mod 42) + 1
             Else
                 ' Non-CE channels run 1..78; serial 1000 gives 1000 Mod 78 = 64, plus 1 = 65. An
                 ' empty or non-numeric serial counts as 0 and gives channel 1 and system id 2.
-                sCID = (Val(tbCurrMonSN.Text) Mod 78) + 1
+                iChanID = (Val(tbCurrMonSN.Text) Mod 78) + 1
             End If
             ' Only the first two characters are kept, because the A8 and A9 records declare a
             ' single data byte.
-            ldSysID = fReturnByteString(lSn).ToString.Substring(0, 2)
-            ldChanID = fReturnByteString(sCID).ToString.Substring(0, 2)
+            ldSysID = fReturnByteString(iSysID).ToString.Substring(0, 2)
+            ldChanID = fReturnByteString(iChanID).ToString.Substring(0, 2)
         End If
 
         ' The first click that passes validation only hides the instructions and relabels the
@@ -112,7 +112,7 @@ Partial Public Class frmMain
             ' To 2). Later records reuse slots 1 and 2, so the header appears once per block.
             ReDim ConfigOut(4)
             ConfigOut(3) = ":00000001FF" & vbCrLf
-            Channel = ""
+            sRecordData = ""
             bGateway = &HFF
             ' "###0" prints at least one digit and no leading zeros: 7 prints "7" and 1000 prints
             ' "1000".
@@ -133,7 +133,7 @@ Partial Public Class frmMain
                 sCustomerIdent = "00"
             End If
 
-            sToDo = Me.sMonitorTypeOut.Substring(2, 2)
+            sDataByte = Me.sMonitorTypeOut.Substring(2, 2)
             ' The termination checkbox overrides the comm combo. The combo's selection on the form
             ' is changed here, and its text is then used in the note line.
             If chkMonTerminated.Checked = True Then
@@ -143,10 +143,10 @@ Partial Public Class frmMain
             End If
             ' The comm index is written as two digits. Together with the two type characters, the
             ' result must give four hex characters, because the record declares two bytes.
-            Channel = Format(cmbMonComm.SelectedIndex, "00") & sToDo
+            sRecordData = Format(cmbMonComm.SelectedIndex, "00") & sDataByte
             ConfigOut(1) = ";Set monitor to " & cmbMonType.Text.ToString.Trim & " and " & cmbMonComm.Text.ToString.Trim & "." & vbCrLf
             ' Two bytes at 0x00A0: the comm index, then the monitor type byte.
-            ConfigOut(2) = ":0200A000" & Channel
+            ConfigOut(2) = ":0200A000" & sRecordData
             ' The checksum is computed over the finished record text without its CRLF. Any later
             ' change to the record text would not be covered by the appended value, so every edit
             ' must come before this call.
@@ -168,23 +168,23 @@ Partial Public Class frmMain
             'Horizontal travel.
             ReDim ConfigOut(4)
             ConfigOut(3) = ":00000001FF" & vbCrLf
-            Channel = ""
+            sRecordData = ""
             bGateway = &HFF
             ' Two bytes at 0x0084. Travel above 340 degrees is written as FFFF, not as the number.
-            Channel = fReturnByteString(Val(tbHorTvl.Text.ToString))
-            If Val(tbHorTvl.Text.ToString) > 340 Then Channel = "FFFF"
+            sRecordData = fReturnByteString(Val(tbHorTvl.Text.ToString))
+            If Val(tbHorTvl.Text.ToString) > 340 Then sRecordData = "FFFF"
             ConfigOut(1) = ";This sets monitor horizontal travel to " & tbHorTvl.Text.ToString & " degrees." & vbCrLf
-            ConfigOut(2) = ":02008400" & Channel
+            ConfigOut(2) = ":02008400" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
 
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
             Next iLoop
             ' Vertical travel goes to 0x0092 and uses the same rule: above 340 is written as FFFF.
-            Channel = fReturnByteString(Val(tbVerTravel.Text.ToString))
-            If Val(tbVerTravel.Text.ToString) > 340 Then Channel = "FFFF"
+            sRecordData = fReturnByteString(Val(tbVerTravel.Text.ToString))
+            If Val(tbVerTravel.Text.ToString) > 340 Then sRecordData = "FFFF"
             ConfigOut(1) = ";This sets the monitor vertical travel to " & tbVerTravel.Text.ToString & " degrees." & vbCrLf
-            ConfigOut(2) = ":02009200" & Channel
+            ConfigOut(2) = ":02009200" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -198,9 +198,9 @@ Partial Public Class frmMain
             If iHSel = -1 Then iHSel = 0 'Make sure the combo box has a selection.
             If iVSel = -1 Then iVSel = 0
             ' Two bytes at 0x00A2: the horizontal speed index, then the vertical one.
-            Channel = Format(iHSel, "00") & Format(iVSel, "00")
+            sRecordData = Format(iHSel, "00") & Format(iVSel, "00")
             ConfigOut(1) = ";The sets the monitor to " & cmbMonHSpeed.Text.ToString.Trim & " horizontal and " & cmbMonMotorSpeed.Text.ToString.Trim & " vertical." & vbCrLf
-            ConfigOut(2) = ":0200A200" & Channel
+            ConfigOut(2) = ":0200A200" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -249,9 +249,9 @@ Partial Public Class frmMain
                     ' The monitor keeps the valve id at 0xD1. Input controls receive it at 0xA2
                     ' further down.
                     ConfigOut(1) = ";Set the valve ID in the monitor." & vbCrLf
-                    Channel = fReturnByteString(Val(tbValveID.Text.ToString))
-                    Channel = Mid(Channel, 1, 2)
-                    ConfigOut(2) = ":0100D100" & Channel
+                    sRecordData = fReturnByteString(Val(tbValveID.Text.ToString))
+                    sRecordData = Mid(sRecordData, 1, 2)
+                    ConfigOut(2) = ":0100D100" & sRecordData
                     ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                     For iLoop = 1 To 2
                         Print(1, ConfigOut(iLoop))
@@ -273,7 +273,7 @@ Partial Public Class frmMain
             ReDim ConfigOut(15)
             ' The resize empties the array, so no older record can be printed with the radio
             ' block.
-            Channel = ""
+            sRecordData = ""
             bGateway = &HFF
 
 
@@ -335,11 +335,11 @@ Partial Public Class frmMain
             ' Supervised mode (59 at 0xD2) is sent only for the three RBA monitor types with the
             ' box checked. Every other case sends FF.
             If ((Me.sMonitorTypeOut = RBA_COBRA_7200SD Or Me.sMonitorTypeOut = RBA_SCORPION_EXM Or Me.sMonitorTypeOut = RBA_BOA_EXM) And Me.chkSupervised.Checked = True) Then
-                sToDo = "59"  'Choose Supervised Mode
+                sDataByte = "59"  'Choose Supervised Mode
             Else
-                sToDo = "FF"  'Choose unSupervised mode
+                sDataByte = "FF"  'Choose unSupervised mode
             End If
-            ConfigOut(11) = ":0100D200" & sToDo
+            ConfigOut(11) = ":0100D200" & sDataByte
             ConfigOut(11) = ConfigOut(11) & fGetCRC(ConfigOut(11)) & vbCrLf
             For iLoop = 10 To 11
                 Print(1, ConfigOut(iLoop))
@@ -361,9 +361,9 @@ Partial Public Class frmMain
         ' this value.
         Match = fComboSelection(cmbValveModel.Name.ToString, cmbValveModel.SelectedIndex)
         If chkValveACAO.Checked = True Then
-            ValveModelLengthSwitch = 3
+            iInputValveModel = 3
         Else
-            ValveModelLengthSwitch = Match
+            iInputValveModel = Match
         End If
 
         'Configure PIC
@@ -377,15 +377,15 @@ Partial Public Class frmMain
             ' Types 5 and 6 send 03 as their type code. Every other type sends its own match
             ' number.
             If Match = 5 Or Match = 6 Then
-                sToDo = "03"
+                sDataByte = "03"
             Else
-                sToDo = Format(Match, "00")
+                sDataByte = Format(Match, "00")
             End If
 
-            Channel = Format(cmbPIComm.SelectedIndex, "00") & sToDo
+            sRecordData = Format(cmbPIComm.SelectedIndex, "00") & sDataByte
 
             ConfigOut(1) = ";The next line sets primary to " & cmbPIType.Text.ToString.Trim & " and " & cmbPIComm.Text.ToString.Trim & vbCrLf
-            ConfigOut(2) = ":0200A000" & Channel
+            ConfigOut(2) = ":0200A000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
@@ -458,7 +458,7 @@ Partial Public Class frmMain
             ' CInt raises an error on a serial that is not a whole number, and that error sends
             ' the save to the handler.
             bGateway = CInt(tbCurrPCSN.Text)
-            Channel = fReturnSerByteString(bGateway)
+            sRecordData = fReturnSerByteString(bGateway)
             ' Four bytes at 0x0FA4: 00, 01 (the primary's role byte), 02, then the group byte
             ' built as in the monitor's group record. This record is written whether or not tbGN
             ' is visible. An empty group box gives Hex(-1), which is more than one byte.
@@ -473,15 +473,15 @@ Partial Public Class frmMain
             ' The four combinations of reversed horizontal and vertical buttons map to 03, 02, 01
             ' and 00, written at 0xD0.
             If chkPIReverseH.Checked = True And chkPIReverseV.Checked = True Then
-                Channel = "03"
+                sRecordData = "03"
             ElseIf chkPIReverseH.Checked = True And chkPIReverseV.Checked = False Then
-                Channel = "02"
+                sRecordData = "02"
             ElseIf chkPIReverseH.Checked = False And chkPIReverseV.Checked = True Then
-                Channel = "01"
+                sRecordData = "01"
             Else
-                Channel = "00"
+                sRecordData = "00"
             End If
-            ConfigOut(2) = ":0100D000" & Channel
+            ConfigOut(2) = ":0100D000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -492,11 +492,11 @@ Partial Public Class frmMain
                 ' The priority is a single digit after "0", so ValvePrioritySelIndex(0) + 1 must
                 ' stay within 1..9 to keep one byte. Slot 0 belongs to the primary and slots 1 to
                 ' 4 to the four secondaries. Unchecked priorities always send 04.
-                sConfigKit = "0" & Trim(Str(ValvePrioritySelIndex(0) + 1))
+                sValvePriority = "0" & Trim(Str(ValvePrioritySelIndex(0) + 1))
             Else
-                sConfigKit = "04"
+                sValvePriority = "04"
             End If
-            ConfigOut(2) = ":0100D200" & sConfigKit
+            ConfigOut(2) = ":0100D200" & sValvePriority
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -504,10 +504,10 @@ Partial Public Class frmMain
 
 
             ConfigOut(1) = ";The next line sets the valve id." & vbCrLf
-            Channel = fReturnByteString(Val(tbValveID.Text.ToString))
-            Channel = Mid(Channel, 1, 2)
+            sRecordData = fReturnByteString(Val(tbValveID.Text.ToString))
+            sRecordData = Mid(sRecordData, 1, 2)
             ' The id keeps only its first two characters, to fit the one-byte record at 0xA2.
-            ConfigOut(2) = ":0100A200" & Channel
+            ConfigOut(2) = ":0100A200" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -518,9 +518,9 @@ Partial Public Class frmMain
                 ' Only the primary receives the 0xD1 valve id and the 0xAE termination record. The
                 ' secondaries get neither.
                 ConfigOut(1) = ";Configure the valve ID to the chosen valve ID" & vbCrLf
-                Channel = fReturnByteString(Val(tbValveID.Text.ToString))
-                Channel = Mid(Channel, 1, 2)
-                ConfigOut(2) = ":0100D100" & Channel
+                sRecordData = fReturnByteString(Val(tbValveID.Text.ToString))
+                sRecordData = Mid(sRecordData, 1, 2)
+                ConfigOut(2) = ":0100D100" & sRecordData
                 ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
@@ -529,13 +529,13 @@ Partial Public Class frmMain
                 'If we are using a valve that will auto-close on stow, configure PIC for terminated bus to provide power for Auto open input.
                 If chkValveTerminated.Checked = True Then
                     ' Termination on writes 01 at 0xAE and off writes 00.
-                    Channel = "01"
+                    sRecordData = "01"
                     ConfigOut(1) = ";Turn the valve termination on" & vbCrLf
                 Else
-                    Channel = "00"
+                    sRecordData = "00"
                     ConfigOut(1) = ";Turn the valve termination off" & vbCrLf
                 End If
-                ConfigOut(2) = ":0100AE00" & Channel
+                ConfigOut(2) = ":0100AE00" & sRecordData
                 ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
                 For iLoop = 1 To 2
                     Print(1, ConfigOut(iLoop))
@@ -547,7 +547,7 @@ Partial Public Class frmMain
             If bValveChosen = True Then
                 ' Models 1 and 4 both write 01 at 0xAC. Any value outside 1..4 writes no model
                 ' record.
-                Select Case ValveModelLengthSwitch
+                Select Case iInputValveModel
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
@@ -607,7 +607,7 @@ Partial Public Class frmMain
             ' the full radio block.
             If cmbPIComm.SelectedIndex <> 2 And cmbPIComm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ReDim ConfigOut(14)
-                Channel = ""
+                sRecordData = ""
                 bGateway = &HFF
 
                 ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrPCSN.Text)), "###0") & vbCrLf
@@ -668,9 +668,9 @@ Partial Public Class frmMain
             Match = fComboSelection(cmbSI1Type.Name.ToString, cmbSI1Type.SelectedIndex)
             ' Secondaries always send their match number as the type code. Types 5 and 6 are not
             ' remapped here as they are for the primary.
-            Channel = Format(cmbSI1Comm.SelectedIndex, "00") & Format(Match, "00")
+            sRecordData = Format(cmbSI1Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI1Type.Text.ToString.Trim & " and " & cmbSI1Comm.Text.ToString.Trim & vbCrLf
-            ConfigOut(2) = ":0200A000" & Channel
+            ConfigOut(2) = ":0200A000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
@@ -715,15 +715,15 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
             If chkS1ReverseH.Checked = True And chkS1ReverseV.Checked = True Then
-                Channel = "03"
+                sRecordData = "03"
             ElseIf chkS1ReverseH.Checked = True And chkS1ReverseV.Checked = False Then
-                Channel = "02"
+                sRecordData = "02"
             ElseIf chkS1ReverseH.Checked = False And chkS1ReverseV.Checked = True Then
-                Channel = "01"
+                sRecordData = "01"
             Else
-                Channel = "00"
+                sRecordData = "00"
             End If
-            ConfigOut(2) = ":0100D000" & Channel
+            ConfigOut(2) = ":0100D000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -733,11 +733,11 @@ Partial Public Class frmMain
             If chkUseValvePriorities.Checked = True Then
                 ' Slot 1 of ValvePrioritySelIndex belongs to the first secondary and must stay
                 ' within 0..8 for a single digit.
-                sConfigKit = "0" & Trim(Str(ValvePrioritySelIndex(1) + 1))
+                sValvePriority = "0" & Trim(Str(ValvePrioritySelIndex(1) + 1))
             Else
-                sConfigKit = "04"
+                sValvePriority = "04"
             End If
-            ConfigOut(2) = ":0100D200" & sConfigKit
+            ConfigOut(2) = ":0100D200" & sValvePriority
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -772,9 +772,9 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             ConfigOut(1) = ";The next line sets the valve id." & vbCrLf
-            Channel = fReturnByteString(Val(tbValveID.Text.ToString))
-            Channel = Mid(Channel, 1, 2)
-            ConfigOut(2) = ":0100A200" & Channel
+            sRecordData = fReturnByteString(Val(tbValveID.Text.ToString))
+            sRecordData = Mid(sRecordData, 1, 2)
+            ConfigOut(2) = ":0100A200" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -782,7 +782,7 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             If bValveChosen = True Then
-                Select Case ValveModelLengthSwitch
+                Select Case iInputValveModel
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
@@ -841,7 +841,7 @@ Partial Public Class frmMain
                 ' The same comm-index exception applies as for the primary: indexes 2 and 3 get
                 ' only the end record.
                 ReDim ConfigOut(14)
-                Channel = ""
+                sRecordData = ""
                 bGateway = &HFF
 
                 ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC1SN.Text)), "###0") & vbCrLf
@@ -891,9 +891,9 @@ Partial Public Class frmMain
 
             ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC2SN.Text)), "###0") & vbCrLf
             Match = fComboSelection(cmbSI2Type.Name.ToString, cmbSI2Type.SelectedIndex)
-            Channel = Format(cmbSI2Comm.SelectedIndex, "00") & Format(Match, "00")
+            sRecordData = Format(cmbSI2Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI2Type.Text.ToString.Trim & " and " & cmbSI2Comm.Text.ToString.Trim & vbCrLf
-            ConfigOut(2) = ":0200A000" & Channel
+            ConfigOut(2) = ":0200A000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
@@ -935,15 +935,15 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
             If chkS2ReverseH.Checked = True And chkS2ReverseV.Checked = True Then
-                Channel = "03"
+                sRecordData = "03"
             ElseIf chkS2ReverseH.Checked = True And chkS2ReverseV.Checked = False Then
-                Channel = "02"
+                sRecordData = "02"
             ElseIf chkS2ReverseH.Checked = False And chkS2ReverseV.Checked = True Then
-                Channel = "01"
+                sRecordData = "01"
             Else
-                Channel = "00"
+                sRecordData = "00"
             End If
-            ConfigOut(2) = ":0100D000" & Channel
+            ConfigOut(2) = ":0100D000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -952,11 +952,11 @@ Partial Public Class frmMain
             ConfigOut(1) = ";The next line sets the valve command priority." & vbCrLf
             If chkUseValvePriorities.Checked = True Then
                 ' Slot 2 of ValvePrioritySelIndex belongs to the second secondary.
-                sConfigKit = "0" & Trim(Str(ValvePrioritySelIndex(2) + 1))
+                sValvePriority = "0" & Trim(Str(ValvePrioritySelIndex(2) + 1))
             Else
-                sConfigKit = "04"
+                sValvePriority = "04"
             End If
-            ConfigOut(2) = ":0100D200" & sConfigKit
+            ConfigOut(2) = ":0100D200" & sValvePriority
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -982,7 +982,7 @@ Partial Public Class frmMain
             End If
 
             If bValveChosen = True Then
-                Select Case ValveModelLengthSwitch
+                Select Case iInputValveModel
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
@@ -1025,9 +1025,9 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             ConfigOut(1) = ";The next line sets the valve id." & vbCrLf
-            Channel = fReturnByteString(Val(tbValveID.Text.ToString))
-            Channel = Mid(Channel, 1, 2)
-            ConfigOut(2) = ":0100A200" & Channel
+            sRecordData = fReturnByteString(Val(tbValveID.Text.ToString))
+            sRecordData = Mid(sRecordData, 1, 2)
+            ConfigOut(2) = ":0100A200" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1057,7 +1057,7 @@ Partial Public Class frmMain
             'NOW DO GLOBAL FOR SECONDARY.
             If cmbSI2Comm.SelectedIndex <> 2 And cmbSI2Comm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ReDim ConfigOut(14)
-                Channel = ""
+                sRecordData = ""
                 bGateway = &HFF
 
                 ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC2SN.Text)), "###0") & vbCrLf
@@ -1108,9 +1108,9 @@ Partial Public Class frmMain
 
             ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC3SN.Text)), "###0") & vbCrLf
             Match = fComboSelection(cmbSI3Type.Name.ToString, cmbSI3Type.SelectedIndex)
-            Channel = Format(cmbSI3Comm.SelectedIndex, "00") & Format(Match, "00")
+            sRecordData = Format(cmbSI3Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI3Type.Text.ToString.Trim & " and " & cmbSI3Comm.Text.ToString.Trim & vbCrLf
-            ConfigOut(2) = ":0200A000" & Channel
+            ConfigOut(2) = ":0200A000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1153,15 +1153,15 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
             If chkS3ReverseH.Checked = True And chkS3ReverseV.Checked = True Then
-                Channel = "03"
+                sRecordData = "03"
             ElseIf chkS3ReverseH.Checked = True And chkS3ReverseV.Checked = False Then
-                Channel = "02"
+                sRecordData = "02"
             ElseIf chkS3ReverseH.Checked = False And chkS3ReverseV.Checked = True Then
-                Channel = "01"
+                sRecordData = "01"
             Else
-                Channel = "00"
+                sRecordData = "00"
             End If
-            ConfigOut(2) = ":0100D000" & Channel
+            ConfigOut(2) = ":0100D000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1170,11 +1170,11 @@ Partial Public Class frmMain
             ConfigOut(1) = ";The next line sets the valve command priority." & vbCrLf
             If chkUseValvePriorities.Checked = True Then
                 ' Slot 3 of ValvePrioritySelIndex belongs to the third secondary.
-                sConfigKit = "0" & Trim(Str(ValvePrioritySelIndex(3) + 1))
+                sValvePriority = "0" & Trim(Str(ValvePrioritySelIndex(3) + 1))
             Else
-                sConfigKit = "04"
+                sValvePriority = "04"
             End If
-            ConfigOut(2) = ":0100D200" & sConfigKit
+            ConfigOut(2) = ":0100D200" & sValvePriority
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1200,7 +1200,7 @@ Partial Public Class frmMain
             End If
 
             If bValveChosen = True Then
-                Select Case ValveModelLengthSwitch
+                Select Case iInputValveModel
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
@@ -1243,9 +1243,9 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             ConfigOut(1) = ";The next line sets the valve id." & vbCrLf
-            Channel = fReturnByteString(Val(tbValveID.Text.ToString))
-            Channel = Mid(Channel, 1, 2)
-            ConfigOut(2) = ":0100A200" & Channel
+            sRecordData = fReturnByteString(Val(tbValveID.Text.ToString))
+            sRecordData = Mid(sRecordData, 1, 2)
+            ConfigOut(2) = ":0100A200" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1275,7 +1275,7 @@ Partial Public Class frmMain
             'NOW DO GLOBAL FOR SECONDARY.
             If cmbSI3Comm.SelectedIndex <> 2 And cmbSI3Comm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ReDim ConfigOut(14)
-                Channel = ""
+                sRecordData = ""
                 bGateway = &HFF
 
                 ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC3SN.Text)), "###0") & vbCrLf
@@ -1330,9 +1330,9 @@ Partial Public Class frmMain
             ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC4SN.Text)), "###0") & vbCrLf
             ConfigOut(1) = ";The next line configures the fourth secondary controller settings." & vbCrLf
             Match = fComboSelection(cmbSI4Type.Name.ToString, cmbSI4Type.SelectedIndex)
-            Channel = Format(cmbSI4Comm.SelectedIndex, "00") & Format(Match, "00")
+            sRecordData = Format(cmbSI4Comm.SelectedIndex, "00") & Format(Match, "00")
             ConfigOut(1) = ";The next line sets secondary to " & cmbSI4Type.Text.ToString.Trim & " and " & cmbSI4Comm.Text.ToString.Trim & vbCrLf
-            ConfigOut(2) = ":0200A000" & Channel
+            ConfigOut(2) = ":0200A000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 0 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1375,15 +1375,15 @@ Partial Public Class frmMain
 
             ConfigOut(1) = ";The next line sets horizontal and vertical button logic." & vbCrLf
             If chkS4ReverseH.Checked = True And chkS4ReverseV.Checked = True Then
-                Channel = "03"
+                sRecordData = "03"
             ElseIf chkS4ReverseH.Checked = True And chkS4ReverseV.Checked = False Then
-                Channel = "02"
+                sRecordData = "02"
             ElseIf chkS4ReverseH.Checked = False And chkS4ReverseV.Checked = True Then
-                Channel = "01"
+                sRecordData = "01"
             Else
-                Channel = "00"
+                sRecordData = "00"
             End If
-            ConfigOut(2) = ":0100D000" & Channel
+            ConfigOut(2) = ":0100D000" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1392,11 +1392,11 @@ Partial Public Class frmMain
             ConfigOut(1) = ";The next line sets the valve command priority." & vbCrLf
             If chkUseValvePriorities.Checked = True Then
                 ' Slot 4 of ValvePrioritySelIndex belongs to the fourth secondary.
-                sConfigKit = "0" & Trim(Str(ValvePrioritySelIndex(4) + 1))
+                sValvePriority = "0" & Trim(Str(ValvePrioritySelIndex(4) + 1))
             Else
-                sConfigKit = "04"
+                sValvePriority = "04"
             End If
-            ConfigOut(2) = ":0100D200" & sConfigKit
+            ConfigOut(2) = ":0100D200" & sValvePriority
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1422,7 +1422,7 @@ Partial Public Class frmMain
             End If
 
             If bValveChosen = True Then
-                Select Case ValveModelLengthSwitch
+                Select Case iInputValveModel
                     Case 1
                         ConfigOut(1) = ";Configure valve model as E3F or E4F." & vbCrLf
                         ConfigOut(2) = ":0100AC0001"
@@ -1465,9 +1465,9 @@ Partial Public Class frmMain
 
             ReDim ConfigOut(4)
             ConfigOut(1) = ";The next line sets the valve id." & vbCrLf
-            Channel = fReturnByteString(Val(tbValveID.Text.ToString))
-            Channel = Mid(Channel, 1, 2)
-            ConfigOut(2) = ":0100A200" & Channel
+            sRecordData = fReturnByteString(Val(tbValveID.Text.ToString))
+            sRecordData = Mid(sRecordData, 1, 2)
+            ConfigOut(2) = ":0100A200" & sRecordData
             ConfigOut(2) = ConfigOut(2) & fGetCRC(ConfigOut(2)) & vbCrLf
             For iLoop = 1 To 2
                 Print(1, ConfigOut(iLoop))
@@ -1497,7 +1497,7 @@ Partial Public Class frmMain
             'NOW DO GLOBAL FOR SECONDARY.
             If cmbSI4Comm.SelectedIndex <> 2 And cmbSI4Comm.SelectedIndex <> 3 Then 'Exception on ending command.
                 ReDim ConfigOut(14)
-                Channel = ""
+                sRecordData = ""
                 bGateway = &HFF
 
                 ConfigOut(0) = "#IC_" & Format(CInt(Val(tbCurrSC4SN.Text)), "###0") & vbCrLf
