@@ -24,7 +24,7 @@ Partial Public Class frmPackage
             cmbSkyStream.SelectedIndex = -1
             cmbCobra.SelectedIndex = -1
         End If
-        Dim giRalnerenIndex As Integer = 0    'variable to call as the selected index on this form, to point to selection within the itemarray
+        Dim iRalnerenIndex As Integer = 0    'variable to call as the selected index on this form, to point to selection within the itemarray
 
         'set the panel containing the controls on the main form visible
         pnlSerNum.Visible = True
@@ -57,13 +57,13 @@ Partial Public Class frmPackage
         cmbRalneren.DropDownHeight = cmbRalneren.Items.Count * (2 * cmbRalneren.Font.Size)
         ' An index of -1 matches no Case below, so the device labels and boxes keep their previous
         ' visibility. Only the label texts cleared above change.
-        giRalnerenIndex = cmbRalneren.SelectedIndex         'set index
+        iRalnerenIndex = cmbRalneren.SelectedIndex         'set index
 
 
         'janky switch statement
-        'the big logic here is that depending on the index of the combo box (giRalnerenIndex are the indexes of the elements of the selected combo box)
+        'the big logic here is that depending on the index of the combo box (iRalnerenIndex are the indexes of the elements of the selected combo box)
         'call the part label, set the text and which box is visible to the user so that only the useful boxes are available
-        Select Case giRalnerenIndex
+        Select Case iRalnerenIndex
             'index 0 is the first in the array. light up the first few boxes, set the text of the controls for those boxes, and collapse the others
             '(2nd, 3rd, and 4th)
             Case 0
@@ -214,7 +214,7 @@ Partial Public Class frmPackage
         SetPackageTermination()
 
         'set panel for the scorpion, same as everything above
-        Dim giScorpionIndex As Integer = 0
+        Dim iScorpionIndex As Integer = 0
         ' The Scorpion group is driven by the same cmbRalneren index, so one Ralneren choice fills
         ' both the Sidewinder and Scorpion groups.
         pnlSerNum.Visible = True
@@ -246,8 +246,8 @@ Partial Public Class frmPackage
 
         ' Again, -1 or an index above 2 matches no Case and leaves the Scorpion fields as they
         ' were.
-        giScorpionIndex = cmbRalneren.SelectedIndex
-        Select Case giScorpionIndex
+        iScorpionIndex = cmbRalneren.SelectedIndex
+        Select Case iScorpionIndex
             Case 0
                 lblScorpionDevice1.Visible = True
                 lblScorpionDevice1.Text = "OEM Serial Number"
@@ -390,7 +390,7 @@ Partial Public Class frmPackage
             cmbRalneren.SelectedIndex = -1
         End If
         'see big description above
-        Dim giRalnerenIndex As Integer = 0
+        Dim iPackageType As Integer = 0
         pnlSerNum.Visible = True
         gbCobra.Visible = True
         lblCobraDevice1.Text = ""
@@ -409,11 +409,11 @@ Partial Public Class frmPackage
 
         'this function reads all the combo boxes in a list to find out what kind of controller is selected. this is either modape or v2
         'if that controller box is shown, then it shows
-        giRalnerenIndex = frmMain.fComboSelection(cmbSelect.Name.ToString, cmbSelect.SelectedIndex)
+        iPackageType = frmMain.fComboSelection(cmbSelect.Name.ToString, cmbSelect.SelectedIndex)
 
         ' The Cases are the codes returned by frmMain.fComboSelection for this box and index, not
         ' raw list positions. Any other code leaves the Cobra fields unchanged.
-        Select Case giRalnerenIndex
+        Select Case iPackageType
             ' Codes 0 and 2 label the first device PM Serial Number and code 1 labels it OEM
             ' Serial Number. All three show a second field labelled HH Serial Number.
             Case 0

@@ -28,7 +28,7 @@ Partial Public Class frmPackage
             cmbRalneren.SelectedIndex = -1
         End If
 
-        Dim flag As Integer = 0
+        Dim iPackageType As Integer = 0
 
         ' The previous layout's labels are blanked, and the save panel is hidden, until the new
         ' serial fields have been filled.
@@ -58,11 +58,11 @@ Partial Public Class frmPackage
         ' The returned code picks which serial fields and labels are shown. Codes 0 to 8 are
         ' handled. Any other value leaves the previous labels and fields as they were and does not
         ' clear their text.
-        flag = frmMain.fComboSelection(cmbScorpion.Name.ToString(), cmbScorpion.SelectedIndex)
+        iPackageType = frmMain.fComboSelection(cmbScorpion.Name.ToString(), cmbScorpion.SelectedIndex)
 
         ' Code 0 shows a single serial field, while every other code shows two. Each branch offers
         ' only the T and TD1 termination boxes.
-        If flag = 0 Then ' Lt, T or TD1 Device Configuration Option - HH serial number only
+        If iPackageType = 0 Then ' Lt, T or TD1 Device Configuration Option - HH serial number only
             lblScorpionDevice1.Visible = True
             lblScorpionDevice1.Text = "HH Serial Number"
             lblScorpionDevice2.Text = ""
@@ -96,7 +96,7 @@ Partial Public Class frmPackage
                 lblT2.Visible = False
             End If
 
-        ElseIf flag = 1 Or flag = 7 Then 'T or TD1 Device Coniguration - Pump serial number and HH serial number
+        ElseIf iPackageType = 1 Or iPackageType = 7 Then 'T or TD1 Device Coniguration - Pump serial number and HH serial number
             lblScorpionDevice1.Visible = True
             lblScorpionDevice1.Text = "PM Serial Number"
             lblScorpionDevice2.Text = "HH Serial Number"
@@ -126,7 +126,7 @@ Partial Public Class frmPackage
                 lblT2.Visible = False
             End If
 
-        ElseIf flag = 2 Or flag = 8 Then ' OEM and T, OEM and TD1
+        ElseIf iPackageType = 2 Or iPackageType = 8 Then ' OEM and T, OEM and TD1
             lblScorpionDevice1.Visible = True
             lblScorpionDevice1.Text = "OEM Serial Number"
             lblScorpionDevice2.Text = "HH Serial Number"
@@ -155,7 +155,7 @@ Partial Public Class frmPackage
                 cbScorpionTD4.Visible = False
                 lblT2.Visible = False
             End If
-        ElseIf flag = 3 Then 'OEM serial number, HH serial number
+        ElseIf iPackageType = 3 Then 'OEM serial number, HH serial number
             lblScorpionDevice1.Visible = True
             lblScorpionDevice1.Text = "OEM Serial Number"
             lblScorpionDevice2.Text = "HH Serial Number"
@@ -184,7 +184,7 @@ Partial Public Class frmPackage
                 cbScorpionTD4.Visible = False
                 lblT2.Visible = False
             End If
-        ElseIf flag = 4 Then 'PM serial number, HH serial number
+        ElseIf iPackageType = 4 Then 'PM serial number, HH serial number
             lblScorpionDevice1.Visible = True
             lblScorpionDevice1.Text = "PM Serial Number"
             lblScorpionDevice2.Text = "HH Serial Number"
@@ -213,7 +213,7 @@ Partial Public Class frmPackage
                 cbScorpionTD4.Visible = False
                 lblT2.Visible = False
             End If
-        ElseIf flag = 5 Then 'PM serial number, HH serial number
+        ElseIf iPackageType = 5 Then 'PM serial number, HH serial number
             lblScorpionDevice1.Visible = True
             lblScorpionDevice1.Text = "PM Serial Number"
             lblScorpionDevice2.Text = "HH Serial Number"
@@ -242,7 +242,7 @@ Partial Public Class frmPackage
                 cbScorpionTD4.Visible = False
                 lblT2.Visible = False
             End If
-        ElseIf flag = 6 Then 'PM serial number, HH serial number
+        ElseIf iPackageType = 6 Then 'PM serial number, HH serial number
             lblScorpionDevice1.Visible = True
             lblScorpionDevice1.Text = "PM Serial Number"
             lblScorpionDevice2.Text = "HH Serial Number"
@@ -295,8 +295,8 @@ Partial Public Class frmPackage
         If Me.Bottom > Screen.PrimaryScreen.WorkingArea.Height Then
             Me.Height = Screen.PrimaryScreen.WorkingArea.Height - (Me.Top + 15)
         End If
-        ' This runs after the layout and field visibility are final, because legalChkBoxes counts
-        ' only boxes in visible groups.
+        ' This runs after the layout and field visibility are final, because fCountTerminations
+        ' counts only boxes in visible groups.
         SetPackageTermination()
     End Sub
     Private Sub tbNumeric_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles tbScorpionSerNum.KeyPress, tbSkyStreamSerNum.KeyPress, tbCobraSerNum.KeyPress, tbSidewinderSerNum.KeyPress, tbScorpionDevice1.KeyPress, tbCobraDevice1.KeyPress, tbSidewinderDevice1.KeyPress, tbScorpionDevice2.KeyPress, tbSkyStreamDevice1.KeyPress, tbCobraDevice2.KeyPress, tbSidewinderDevice2.KeyPress, tbScorpionDevice3.KeyPress, tbSkyStreamDevice2.KeyPress, tbCobraDevice3.KeyPress, tbSidewinderDevice3.KeyPress, tbScorpionDevice4.KeyPress, tbSkyStreamDevice3.KeyPress, tbCobraDevice4.KeyPress, tbSidewinderDevice4.KeyPress, tbSkyStreamDevice4.KeyPress
@@ -304,11 +304,11 @@ Partial Public Class frmPackage
         ' replaced with Chr(0), which suppresses it.
         If InStr("0123456789" & vbTab & vbBack & Chr(127), e.KeyChar.ToString) = 0 Then e.KeyChar = Chr(0)
     End Sub
-    Private Sub tbSkyStream_TextChanged(sender As Object, e As System.EventArgs) Handles tbScorpionSerNum.TextChanged, tbSkyStreamSerNum.TextChanged, tbCobraSerNum.TextChanged, tbSidewinderSerNum.TextChanged, tbScorpionDevice1.TextChanged, tbCobraDevice1.TextChanged, tbSidewinderDevice1.TextChanged, tbScorpionDevice2.TextChanged, tbSkyStreamDevice1.TextChanged, tbCobraDevice2.TextChanged, tbSidewinderDevice2.TextChanged, tbScorpionDevice3.TextChanged, tbSkyStreamDevice2.TextChanged, tbCobraDevice3.TextChanged, tbSidewinderDevice3.TextChanged, tbScorpionDevice4.TextChanged, tbSkyStreamDevice3.TextChanged, tbCobraDevice4.TextChanged, tbSidewinderDevice4.TextChanged, tbSkyStreamDevice4.TextChanged
-        Dim tbExample As TextBox
-        tbExample = sender
+    Private Sub tbNumeric_TextChanged(sender As Object, e As System.EventArgs) Handles tbScorpionSerNum.TextChanged, tbSkyStreamSerNum.TextChanged, tbCobraSerNum.TextChanged, tbSidewinderSerNum.TextChanged, tbScorpionDevice1.TextChanged, tbCobraDevice1.TextChanged, tbSidewinderDevice1.TextChanged, tbScorpionDevice2.TextChanged, tbSkyStreamDevice1.TextChanged, tbCobraDevice2.TextChanged, tbSidewinderDevice2.TextChanged, tbScorpionDevice3.TextChanged, tbSkyStreamDevice2.TextChanged, tbCobraDevice3.TextChanged, tbSidewinderDevice3.TextChanged, tbScorpionDevice4.TextChanged, tbSkyStreamDevice3.TextChanged, tbCobraDevice4.TextChanged, tbSidewinderDevice4.TextChanged, tbSkyStreamDevice4.TextChanged
+        Dim tbSerial As TextBox
+        tbSerial = sender
         ' MaxLength 6 caps typed input to the six-digit serial length that OpenSavePanel requires.
-        tbExample.MaxLength = 6
+        tbSerial.MaxLength = 6
         ' The save panel's visibility is re-evaluated after every edit to any serial field.
         OpenSavePanel()
     End Sub
@@ -378,9 +378,9 @@ Partial Public Class frmPackage
     Private Sub OpenSavePanel()
         Dim subControl As Control
         Dim tbEmpty As TextBox
-        Dim Flag As Boolean = True
+        Dim bShowSavePanel As Boolean = True
         If (gbSidewinder.Visible = False) And (gbScorpion.Visible = False) And (gbCobra.Visible = False) And (gbSkyStream.Visible = False) Then
-            Flag = False
+            bShowSavePanel = False
         Else
             If gbSidewinder.Visible = True Then
                 For Each subControl In gbSidewinder.Controls
@@ -390,7 +390,7 @@ Partial Public Class frmPackage
                         tbEmpty = subControl
                         ' Visible also reads False when the parent group is hidden, so this check
                         ' relies on the group test above.
-                        If tbEmpty.Visible = True And tbEmpty.Text.ToString.Length < 6 Then Flag = False
+                        If tbEmpty.Visible = True And tbEmpty.Text.ToString.Length < 6 Then bShowSavePanel = False
                     End If
                 Next
             End If
@@ -398,7 +398,7 @@ Partial Public Class frmPackage
                 For Each subControl In gbScorpion.Controls
                     If subControl.GetType.ToString = "System.Windows.Forms.TextBox" Then
                         tbEmpty = subControl
-                        If tbEmpty.Visible = True And tbEmpty.Text.ToString.Length < 6 Then Flag = False
+                        If tbEmpty.Visible = True And tbEmpty.Text.ToString.Length < 6 Then bShowSavePanel = False
                     End If
                 Next
             End If
@@ -406,7 +406,7 @@ Partial Public Class frmPackage
                 For Each subControl In gbSkyStream.Controls
                     If subControl.GetType.ToString = "System.Windows.Forms.TextBox" Then
                         tbEmpty = subControl
-                        If tbEmpty.Visible = True And tbEmpty.Text.ToString.Length < 6 Then Flag = False
+                        If tbEmpty.Visible = True And tbEmpty.Text.ToString.Length < 6 Then bShowSavePanel = False
                     End If
                 Next
             End If
@@ -414,12 +414,12 @@ Partial Public Class frmPackage
                 For Each subControl In gbCobra.Controls
                     If subControl.GetType.ToString = "System.Windows.Forms.TextBox" Then
                         tbEmpty = subControl
-                        If tbEmpty.Visible = True And tbEmpty.Text.ToString.Length < 6 Then Flag = False
+                        If tbEmpty.Visible = True And tbEmpty.Text.ToString.Length < 6 Then bShowSavePanel = False
                     End If
                 Next
             End If
         End If
-        If Flag = True Then
+        If bShowSavePanel = True Then
             pnlSavePopup.Visible = True
             ' The panel sits 15 px to the right of pnlSerNum, and the form grows to leave a 50 px
             ' margin. For example, if pnlSerNum.Right is 600, the panel's Left is 615. If the
@@ -439,7 +439,7 @@ Partial Public Class frmPackage
         If bAvoidMultipleTrueEvents = True Then Exit Sub
         bAvoidMultipleTrueEvents = True
         chk = CType(sender, CheckBox)
-        If legalChkBoxes() > 2 Then
+        If fCountTerminations() > 2 Then
             ' Only a check can push the count above two, so flipping the box back always returns
             ' the count to exactly two. The reverted state is the unchecked one.
             chk.Checked = Not chk.Checked
@@ -456,7 +456,7 @@ Partial Public Class frmPackage
     ''' Counts checked termination boxes only in groups that are visible. Boxes left checked inside
     ''' a hidden group are ignored.
     ''' </summary>
-    Private Function legalChkBoxes() As Integer
+    Private Function fCountTerminations() As Integer
         Dim iCount As Integer = 0
         If gbSidewinder.Visible = True Then
             If cbSidewinderT.Checked = True Then iCount = iCount + 1

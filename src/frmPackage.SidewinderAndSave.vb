@@ -446,7 +446,7 @@ Partial Public Class frmPackage
     Private Function fmyGetCRC(ByVal sStringIn As String) As String
         Dim iCRC As Integer = 0
         Dim sByteString As String = ""
-        Dim sTotal As Integer = 0
+        Dim iTotal As Integer = 0
         Dim i As Integer = 0
         Dim iByteLen As Integer = 0
 
@@ -463,11 +463,11 @@ Partial Public Class frmPackage
         For i = 0 To iByteLen
 
             sByteString = "&H" & sStringIn.Substring((i * 2), 2)
-            sTotal = sTotal + CDbl(sByteString)
+            iTotal = iTotal + CDbl(sByteString)
         Next
 
 
-        sStringIn = Hex(sTotal)
+        sStringIn = Hex(iTotal)
 
         ' Only the low byte of the sum counts. A sum of 300 (12C) uses 2C.
         If sStringIn.Length > 2 Then
@@ -495,7 +495,7 @@ Partial Public Class frmPackage
     Private Function fGetCRC(ByVal sStringIn As String) As String
         Dim iCRC As Integer = 0
         Dim sByteString As String = ""
-        Dim sTotal As Integer = 0
+        Dim iTotal As Integer = 0
         Dim i As Integer = 0
         Dim iByteLen As Integer = 0
 
@@ -510,11 +510,11 @@ Partial Public Class frmPackage
         For i = 0 To iByteLen
 
             sByteString = "&H" & sStringIn.Substring((i * 2), 2)
-            sTotal = sTotal + CDbl(sByteString)
+            iTotal = iTotal + CDbl(sByteString)
         Next
 
 
-        sStringIn = Hex(sTotal)
+        sStringIn = Hex(iTotal)
 
         If sStringIn.Length > 2 Then
             'ONLY THE LAST TWO DIGITS
