@@ -443,55 +443,6 @@ Partial Public Class frmPackage
     ''' 256. For example "0102" sums to 3 and gives "FD". The input should hold an even number of
     ''' hex digits. A pair that is not hex makes the conversion throw.
     ''' </summary>
-    Private Function fmyGetCRC(ByVal sStringIn As String) As String
-        Dim iCRC As Integer = 0
-        Dim sByteString As String = ""
-        Dim iTotal As Integer = 0
-        Dim i As Integer = 0
-        Dim iByteLen As Integer = 0
-
-        iCRC = 0
-        'THIS FUNCTION TAKES A STRING OF TEXT AND PERFORMS A CHECKSUM ON THE BYTES
-
-        '************************PUT THE SUM HERE AND ADD THEM
-        '************************CALCULATE THE CRC BYTE AND RETURN IT
-
-        iByteLen = CType((sStringIn.Length / 2) - 1, Integer)
-
-        ' An empty string gives an upper bound of -1, so the loop does not run and the sum stays
-        ' 0.
-        For i = 0 To iByteLen
-
-            sByteString = "&H" & sStringIn.Substring((i * 2), 2)
-            iTotal = iTotal + CDbl(sByteString)
-        Next
-
-
-        sStringIn = Hex(iTotal)
-
-        ' Only the low byte of the sum counts. A sum of 300 (12C) uses 2C.
-        If sStringIn.Length > 2 Then
-            'ONLY THE LAST TWO DIGITS
-            sByteString = sStringIn.Substring(sStringIn.Length - 2, 2)
-            iCRC = 256 - CDbl("&H" & sByteString)
-        Else
-            iCRC = 256 - CDbl("&H" & sStringIn)
-        End If
-
-        ' Keeps the result at exactly two digits. 10 becomes "0A", and a low byte of zero gives
-        ' 256 ("100"), which is cut to "00".
-        Dim sTemp As String = Hex(iCRC).ToString.PadLeft(2, "0")
-        If sTemp.Length > 2 Then
-            sTemp = sTemp.Substring(sTemp.Length - 2, 2)
-        End If
-
-        Return sTemp
-    End Function
-
-    ''' <summary>
-    ''' Same computation as fmyGetCRC: 256 minus the low byte of the summed hex pairs, returned as
-    ''' two hex digits. For example "0102" gives "FD" and an empty string gives "00".
-    ''' </summary>
     Private Function fGetCRC(ByVal sStringIn As String) As String
         Dim iCRC As Integer = 0
         Dim sByteString As String = ""
